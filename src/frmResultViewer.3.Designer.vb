@@ -1,0 +1,4 @@
+Partial Class frmResultViewer
+    Inherits System.Windows.Forms.Form
+
+End Class
