@@ -46,7 +46,7 @@ Public Class ucPipelineInfo
         ' utilization 0.8 gives 0.2 / 0.4 = 0.5; anything below the setting scores negative.
         riskScore = (utilization - My.Settings.RiskZeroForUtilization) / (1.0R - My.Settings.RiskZeroForUtilization)
 
-        Dim markerColor As Color = riskColor(riskScore)
+        Dim markerColor As Color = clsMathFunctions.riskColor(riskScore)
         Dim graphics = PanelRiskBall.CreateGraphics
 
         graphics.Clear(SystemColors.Control)
