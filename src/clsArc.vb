@@ -70,7 +70,7 @@ Public Class clsArc
                    ByVal toLon As Double, ByVal toLat As Double, ByVal toDomain As eGameObjectDomain, ByVal maxSpeed As Double)
         ' Fresh node objects are created here, so an arc built from coordinates shares no node
         ' with any other arc.
-        MyClass.New(New clsNode(fromLon, fromLat, fromDomain), New clsNode(toLon, toLat, toDomain), maxSpeed)
+        MyClass.New(New clsNode("", fromLon, fromLat, fromDomain), New clsNode("", toLon, toLat, toDomain), maxSpeed)
 
     End Sub
 

@@ -997,7 +997,7 @@ Public Class clsDataManager
         For Each ta As clsTransportationAssetType In Me.c_transAssetTypes
             For Each tc As clsTransportationConfiguration In ta.Configurations
                 ' Each transportation configuration keeps the supply type with a quantity of 0.
-                tc.Item(supplyType) = 0
+                tc.MaxLoad(supplyType) = 0
             Next
         Next
         'remove this supply type from the units
@@ -1006,7 +1006,7 @@ Public Class clsDataManager
             For i = 0 To Me.GameDuration - 1
                 ' Removes the supply type from each day of the unit script, then sets its
                 ' increment and on-hand amounts to 0 for that day.
-                us.Item(i).Remove(supplyType)
+                us.SupplyingLogNodes(i).Remove(supplyType)
                 us.setSupplyIncrement(i, supplyType, 0)
                 us.setOnHand(i, supplyType, 0)
             Next

@@ -119,7 +119,7 @@ Public Class clsLogNode
             Dim amount As Double = storageCapacity - Me.onHand(supplyType)
             ' request amount of supply to fill storage
             If amount > 0 Then
-                requests.Add(New clsSupplyRequest(Me, supplyType, amount, Me.c_supplyRequestLevel.Item(supplyCapacityPair.Key)))
+                requests.Add(New clsSupplyRequest(Me, supplyType, amount, Me.c_supplyRequestLevel.Item(supplyCapacityPair.Key), If(getSingleDayConsumption.ContainsKey(supplyType), getSingleDayConsumption(supplyType), 0.0)))
             End If
         Next
         Return requests
@@ -292,7 +292,7 @@ Public Class clsLogNode
             ' Any other handling mode leaves isInteger False, which is universal flow behaviour.
             Case eTransportDeliveryModel.INTEGER_BASE, eTransportDeliveryModel.INTEGER_PLUS
                 isInteger = True
-            Case eTransportDeliveryModel.UNIVERSAL_FLOW
+            Case eTransportDeliveryModel.FLOATING
                 isInteger = False
         End Select
 
@@ -358,7 +358,7 @@ Public Class clsLogNode
         Dim possibleFulfillment As Double
 
         ' route does not support configuration
-        If Not route(transConfig) Then Return 0
+        If Not route.IsFeasible(transConfig) Then Return 0
 
         ' In integer modes the route must take at least one sortie load (or the whole fulfillment
         ' if smaller) before expansion is tried; in universal flow the threshold is 0, so

@@ -269,7 +269,7 @@ Public Class clsUnit
     End Property
     Public ReadOnly Property SupplyingLogNodes As Dictionary(Of clsSupplyType, clsLogNode)
         Get
-            Return Me.UnitScript.Supply(Me.Day)
+            Return Me.UnitScript.SupplyingLogNodes(Me.Day)
         End Get
     End Property
 
@@ -339,7 +339,7 @@ Public Class clsUnit
     Protected Overridable Function knownSupplyTypes() As IEnumerable(Of clsSupplyType)
         Dim s As New List(Of clsSupplyType)
         s.AddRange(Me.UnitScript.OnHands(Me.Day).Keys)
-        s.AddRange(Me.UnitScript.Supply(Me.Day).Keys)
+        s.AddRange(Me.UnitScript.SupplyingLogNodes(Me.Day).Keys)
         ' Requires a consumption class for the current day. Distinct removes types that appear in
         ' more than one source.
         s.AddRange(Me.ConsumptionClass.getSupplyTypes)

@@ -219,26 +219,26 @@ Public Class ucArcEditControl
 
         ' We do have a node on each combo box
         Select Case node1.Domain
-            Case Enumerations.clsEnumerations.eGameObjectDomain.GROUND
+            Case Enumerations.clsEnumerations.eGameObjectDomain.LAND
                 Select Case node2.Domain
-                    Case Enumerations.clsEnumerations.eGameObjectDomain.GROUND, Enumerations.clsEnumerations.eGameObjectDomain.GROUND_SEA
+                    Case Enumerations.clsEnumerations.eGameObjectDomain.LAND, Enumerations.clsEnumerations.eGameObjectDomain.SHORE
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.CROSS_COUNTRY)
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.HIGHWAY)
                 End Select
 
             Case Enumerations.clsEnumerations.eGameObjectDomain.SEA
                 Select Case node2.Domain
-                    Case Enumerations.clsEnumerations.eGameObjectDomain.SEA, Enumerations.clsEnumerations.eGameObjectDomain.GROUND_SEA
+                    Case Enumerations.clsEnumerations.eGameObjectDomain.SEA, Enumerations.clsEnumerations.eGameObjectDomain.SHORE
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.SEA)
                 End Select
-            Case Enumerations.clsEnumerations.eGameObjectDomain.GROUND_SEA
+            Case Enumerations.clsEnumerations.eGameObjectDomain.SHORE
                 Select Case node2.Domain
-                    Case Enumerations.clsEnumerations.eGameObjectDomain.GROUND
+                    Case Enumerations.clsEnumerations.eGameObjectDomain.LAND
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.CROSS_COUNTRY)
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.HIGHWAY)
                     Case Enumerations.clsEnumerations.eGameObjectDomain.SEA
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.SEA)
-                    Case Enumerations.clsEnumerations.eGameObjectDomain.GROUND_SEA
+                    Case Enumerations.clsEnumerations.eGameObjectDomain.SHORE
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.CROSS_COUNTRY)
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.HIGHWAY)
                         comboMode.Items.Add(Enumerations.clsEnumerations.eNetworkMode.SEA)

@@ -133,9 +133,9 @@ Public Class ucLogNodeEditControl
             End If
 
             ' Sets all other values.
-            Me.supplyTypeDataGridView.Rows(rowIndex).Cells(STORAGE_CAPACITY_COL).Value = logNode.StorageCapacity(supplyType)
+            Me.supplyTypeDataGridView.Rows(rowIndex).Cells(STORAGE_CAPACITY_COL).Value = logNode.Storage(supplyType)
             Me.supplyTypeDataGridView.Rows(rowIndex).Cells(THROUGHPUT_COL).Value = logNode.Throughput(supplyType)
-            Me.supplyTypeDataGridView.Rows(rowIndex).Cells(INCREMENT_COL).Value = logNode.IncrementLength(supplyType)
+            Me.supplyTypeDataGridView.Rows(rowIndex).Cells(INCREMENT_COL).Value = logNode.SupplyIncrement(supplyType)
 
             ' Prepares for the next row.
             rowIndex += 1
@@ -257,7 +257,7 @@ Public Class ucLogNodeEditControl
 
             Case INCREMENT_COL
                 ' Sets the new value.
-                logNode(supplyType) = Me.supplyTypeDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+                logNode.SupplyIncrement(supplyType) = Me.supplyTypeDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
 
             Case STORAGE_CAPACITY_COL
                 ' Sets the new value.

@@ -480,13 +480,13 @@ Public Class ucMapControl
 
                             ' Arc modes other than road, shore road and sea lane are not drawn.
                             Select Case arc.Mode
-                                Case Enumerations.clsEnumerations.eNetworkMode.ROAD, Enumerations.clsEnumerations.eNetworkMode.SHOREROAD
+                                Case Enumerations.clsEnumerations.eNetworkMode.HIGHWAY, Enumerations.clsEnumerations.eNetworkMode.CROSS_COUNTRY
                                     If arc.IsOpen Then
                                         c_graphics.DrawLine(PenRoad, p1.X, p1.Y, p2.X, p2.Y)
                                     Else
                                         c_graphics.DrawLine(PenRoadClosed, p1.X, p1.Y, p2.X, p2.Y)
                                     End If
-                                Case Enumerations.clsEnumerations.eNetworkMode.SEALANE
+                                Case Enumerations.clsEnumerations.eNetworkMode.SEA
                                     If arc.IsOpen Then
                                         c_graphics.DrawLine(PenSeaLane, p1.X, p1.Y, p2.X, p2.Y)
                                     Else
@@ -802,7 +802,7 @@ Public Class ucMapControl
                     buildCmuGobSelect(gobList, New Point(e.X, e.Y))
                 End If
 
-            Case Enumerations.clsEnumerations.eMapMode.EDIT_ARC
+            Case Enumerations.clsEnumerations.eMapMode.ADD_ARC_POINTS
                 'the calling edit control is waiting for a click. Create or add
                 'points to the current arc. If the selected point is already on the
                 'arc's intermediate coordinate list, remove it. Otherwise, add it.
@@ -814,7 +814,7 @@ Public Class ucMapControl
                 arc.addIntermediateCoord(c)
                 redrawMap()
 
-            Case Enumerations.clsEnumerations.eMapMode.EDIT_NODE
+            Case Enumerations.clsEnumerations.eMapMode.MOVE_NODE
                 'the calling edit control is waiting for a click. When the click event occurs, 
                 'change the location of the current node and return to selection mode.
 
@@ -1615,6 +1615,10 @@ Public Class ucMapControl
     Private Sub nodeAdded(newNode As clsNode, e As EventArgs)
         AddHandler newNode.locationHasChanged, AddressOf nodeLocationChanged
         AddHandler newNode.nodeDomainChanging, AddressOf nodeModeChanged
+    End Sub
+
+    Private Sub unitAdded(newUnit As clsUnit, e As EventArgs)
+        AddHandler newUnit.locationHasChanged, AddressOf unitLocationChanged
     End Sub
 
     Private Sub nodeLocationChanged(node As clsNode, e As EventArgs)

@@ -138,7 +138,7 @@ Public Class ucUnitEditControl
             End If
 
             'Get supply increment qty
-            supplyTypeDataGridView.Rows(supplyIdx).Cells("incrementQty").Value = myUnit.increment(supply)
+            supplyTypeDataGridView.Rows(supplyIdx).Cells("incrementQty").Value = myUnit.SupplyIncrement(supply)
 
             'Increment the row count
             supplyIdx += 1
@@ -224,7 +224,7 @@ Public Class ucUnitEditControl
                 Dim myNewQty As Double = CDbl(supplyTypeDataGridView.Rows(e.RowIndex).Cells("incrementQty").Value)
 
                 'Pass through the new value
-                myUnit.increment(mySupplyType) = myNewQty
+                myUnit.SupplyIncrement(mySupplyType) = myNewQty
             Case Else
                 Exit Sub
         End Select

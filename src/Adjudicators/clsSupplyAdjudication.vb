@@ -1016,7 +1016,7 @@ Public Class clsSupplyAdjudication
         Select Case transportConfig.TransportationAssetType.Category
             Case eTransAssetCategory.AIRCRAFT
                 Return New clsRouteAir(source, destination)
-            Case eTransAssetCategory.TRUCK
+            Case eTransAssetCategory.VEHICLE
                 ' A truck configuration that excludes both road modes has no network. Excluding
                 ' one mode leaves the other, and excluding neither uses the combined land network.
                 If transportConfig.DomainExclusions.Contains(eNetworkMode.HIGHWAY) And transportConfig.DomainExclusions.Contains(eNetworkMode.CROSS_COUNTRY) Then
@@ -1028,7 +1028,7 @@ Public Class clsSupplyAdjudication
                 Else
                     Return djikstras(sourceNode, destinationNode, d_connectedLandArcs, minFlow)
                 End If
-            Case eTransAssetCategory.SEA
+            Case eTransAssetCategory.VESSEL
                 Return djikstras(sourceNode, destinationNode, d_connectedSeaArcs, minFlow)
             Case Else
                 Return Nothing

@@ -88,7 +88,7 @@ Public Class clsArcScriptParser
                     ' Column 2: Field
                     Select Case getArcScriptFieldEnumFromString(row(2))
 
-                        Case eArcScriptField.eIsOpen
+                        Case eArcScriptField.IS_OPEN
                             ' Column 3 is always present here because rows with fewer than 4
                             ' columns were skipped above.
                             If Not isValidBooleanExpression(row(3)) Then
@@ -99,7 +99,7 @@ Public Class clsArcScriptParser
                                 arc.Script.setIsOpen(arcScriptDay, CBool(evaluateBoolean(row(3))))
                             End If
 
-                        Case eArcScriptField.eTrafficLimit
+                        Case eArcScriptField.TRAFFIC_CAPACITY
                             ' Column 3: Traffic Capacity
                             dummy = verifyDataExistsInString("Arc Script", "Traffic Capacity", iRow, row, 3)
                             If Not dummy.Equals(String.Empty) Then

@@ -80,7 +80,7 @@ Public Class clsConfigurationParser
                 csvArray = MyReader.ReadFields()
                 ' NA is what the lookup returns for unrecognized text. It is rejected before
                 ' assignment, so dm never holds NA for this setting.
-                If Enumerations.clsEnumerations.getMeasurementSystemEnumFromString(csvArray(1)) = Enumerations.clsEnumerations.eMeasurementSystem.NA Then
+                If Enumerations.clsEnumerations.getMeasurementSystemEnumFromString(csvArray(1)) = Nothing Then
                     MsgBox(csvArray(1) & ": Invalid measurement system in the configuration file.  Must be METRIC or CUSTOMARY.  Parsing will be terminated.")
                     Return False
                 End If
@@ -94,7 +94,7 @@ Public Class clsConfigurationParser
                 csvArray = MyReader.ReadFields()
                 ' NA is rejected here for the same reason, so dm never holds NA for the supply
                 ' adjudication method.
-                If Enumerations.clsEnumerations.getSupplyAdjMethodEnumFromString(csvArray(1)) = Enumerations.clsEnumerations.eTransportDeliveryModel.NA Then
+                If Enumerations.clsEnumerations.getSupplyAdjMethodEnumFromString(csvArray(1)) = Nothing Then
                     MsgBox(csvArray(1) & ": Invalid supply adjudication methodology in the configuration file.  Must be INTEGER_BASE, INTEGER_PLUS, or FLOATING.  Parsing will be terminated.")
                     Return False
                 End If

@@ -87,7 +87,7 @@ Public Class clsLogNodeScriptParser
                     'Determine field to set
                     Select Case getLogNodeScriptFieldEnumFromString(line(2))
 
-                        Case eLogNodeScriptField.MaxStorage
+                        Case eLogNodeScriptField.MAX_STORAGE_CAP_BY_SUPPLY
                             ' Quantity fields need column 4, so they require five columns.
                             If line.Count < 5 Then
                                 errorMsgs &= "Log node script defined on row " & x.ToString & " does not have the minimum number of required fields defined.  This log node script will not be loaded." & vbNewLine & vbNewLine
@@ -136,7 +136,7 @@ Public Class clsLogNodeScriptParser
                         ' Follows the same rules as MaxStorage: five columns, a default of 0, and
                         ' the value applies from the scripted day to the end, so row order
                         ' matters.
-                        Case eLogNodeScriptField.NewYtdMaxOutput
+                        Case eLogNodeScriptField.MAX_DAILY_DIST_BY_SUPPLY
                             If line.Count < 5 Then
                                 errorMsgs &= "Log node script defined on row " & x.ToString & " does not have the minimum number of required fields defined.  This log node script will not be loaded." & vbNewLine & vbNewLine
                                 Continue While
@@ -176,7 +176,7 @@ Public Class clsLogNodeScriptParser
 
                         ' Follows the same rules as MaxStorage, keyed by transportation asset type
                         ' instead of supply type.
-                        Case eLogNodeScriptField.NewTransportationAssets
+                        Case eLogNodeScriptField.TRANS_ASSET_QTY
                             If line.Count < 5 Then
                                 errorMsgs &= "Log node script defined on row " & x.ToString & " does not have the minimum number of required fields defined.  This log node script will not be loaded." & vbNewLine & vbNewLine
                                 Continue While
@@ -215,7 +215,7 @@ Public Class clsLogNodeScriptParser
 
                         ' Unlike the quantity fields, the open/closed override is set for the
                         ' scripted day only, not for the remaining days.
-                        Case eLogNodeScriptField.IsOpen
+                        Case eLogNodeScriptField.IS_OPEN
                             ' Column 3 is always present here, because rows with fewer than four
                             ' columns were rejected above.
                             If line(3) Is Nothing Then

@@ -125,7 +125,7 @@ Public Class clsNodeParser
                     Else
                         ' NULL_VALUE marks domain text that could not be matched to an enumeration
                         ' value.
-                        If getDomainEnumFromString(fields(4)) = eGameObjectDomain.NULL_VALUE Then
+                        If getDomainEnumFromString(fields(4)) = Nothing Then
                             errorMsgs &= fields(4) & ": Invalid domain enumeration for node " & node.Name & ".  It will be set to the default, " & getDomainStringFromEnum(eGameObjectDomain.LAND) & "." & vbNewLine & vbNewLine
                             node.Domain = eGameObjectDomain.LAND
                         Else

@@ -81,7 +81,7 @@ Public Class clsTransAssetTypeParser
                         If theError <> "" Then
                             errorMsgs &= theError & "  It will be set to the default, " & getTransAssetCategoryStringFromEnum(eTransAssetCategory.VEHICLE) & "." & vbNewLine & vbNewLine
                         Else
-                            If getTransAssetCategoryEnumFromString(curAssets(CAT_COL)) = eTransAssetCategory.ERROR Then
+                            If getTransAssetCategoryEnumFromString(curAssets(CAT_COL)) = Nothing Then
                                 errorMsgs &= curAssets(CAT_COL).ToString & ": Invalid category assigned to transportation asset type on row " & rowIndex.ToString & ".  It will be set to the default, " & getTransAssetCategoryStringFromEnum(eTransAssetCategory.VEHICLE) & "." & vbNewLine & vbNewLine
                             Else
                                 curCategory = getTransAssetCategoryEnumFromString(curAssets(CAT_COL))

@@ -346,7 +346,7 @@ Namespace Parsers
                                 End If
 
                                 ' NULL is the result for a domain string that is not recognised.
-                                If getDomainEnumFromString(line_fields(3)) = eGameObjectDomain.NULL Then
+                                If getDomainEnumFromString(line_fields(3)) = Nothing Then
                                     errormsgs = errormsgs & line_fields(3) & ": Invalid domain enumeration for on row " & ln.ToString & " of the unit script file.  This unit script will not be loaded." & vbCrLf & vbCrLf
                                     Continue While
                                 End If
