@@ -18,6 +18,8 @@ Public Class clsMain
         bw_adjudication = New System.ComponentModel.BackgroundWorker
         bw_adjudication.WorkerReportsProgress = False
         bw_adjudication.WorkerSupportsCancellation = False
+        ' The form's Load and its menus read dataManager, so an empty one exists before it opens.
+        createNewDataManager()
         f_formMain = New frmMain
         f_formMain.ShowDialog()
     End Sub
