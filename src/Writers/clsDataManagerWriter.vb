@@ -84,8 +84,8 @@ Public Class clsDataManagerWriter
     End Function
 
     ''' <summary>
-    ''' Every path that cannot be opened is listed, whether it is locked, denied or missing. A file
-    ''' that does not exist yet also fails, because FileMode.Open requires an existing file.
+    ''' Every path that cannot be opened is listed, whether it is locked or denied. A file that
+    ''' does not exist yet, as in a new game, is created here and written below.
     ''' </summary>
     Private Function verifyAllInputFilesClosed() As Boolean
         Dim msg As String = ""
@@ -95,7 +95,7 @@ Public Class clsDataManagerWriter
             Try
                 ' File.Open with only a mode asks for read/write access and no sharing, so it
                 ' fails while another process holds the file open.
-                testStream = File.Open(path, FileMode.Open)
+                testStream = File.Open(path, FileMode.OpenOrCreate)
                 testStream.Close()
 
             Catch ex As Exception

@@ -1,0 +1,44 @@
+''' <summary>
+''' Opens the sample game the way frmMain does: a new data manager, then parseConfigFile, from the
+''' top folder that the sample's relative paths assume.
+''' </summary>
+Public Module SampleGame
+
+    Public Const CONFIG As String = "tests/data/sample/sample.csv"
+
+    Public Function openGame(Optional ByVal configFile As String = CONFIG) As clsDataManager
+        Dim folder As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until IO.File.Exists(IO.Path.Combine(folder.FullName, CONFIG))
+            folder = folder.Parent
+        Loop
+        Environment.CurrentDirectory = folder.FullName
+        clsMain.createNewDataManager()
+        ' parseConfigFile shows its error window modally when a file has problems. It runs on a
+        ' thread of its own here, so such a window fails the test instead of waiting for a click.
+        Dim parsed As Boolean
+        Dim parser As New Threading.Thread(Sub() parsed = clsMain.dataManager.parseConfigFile(configFile))
+        parser.IsBackground = True
+        parser.Start()
+        Assert.True(parser.Join(60000), "parsing " & configFile & " showed a message box")
+        Assert.True(parsed, "parseConfigFile refused " & configFile)
+        Return clsMain.dataManager
+    End Function
+
+    ''' <summary>
+    ''' Points the configuration and every data file at a new temporary folder, as
+    ''' clsDataManager.createNewGame does, so that a save does not overwrite the sample.
+    ''' </summary>
+    Public Function moveGameToTempFolder(ByVal dm As clsDataManager) As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lawst-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim gameName As String = dm.GameName, duration As Integer = dm.GameDuration, method = dm.SupplyAdjudicationMethod, start As Integer = dm.StartDayIndex
+        dm.createNewGame(gameName, folder)
+        dm.GameDuration = duration
+        dm.SupplyAdjudicationMethod = method
+        dm.StartDayIndex = start
+        dm.OutputDirectory = folder & "/output/"
+        IO.Directory.CreateDirectory(dm.OutputDirectory)
+        Return dm.ConfigurationFilename
+    End Function
+
+End Module
