@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Opens the sample game the way frmMain does: a new data manager, then parseConfigFile, from the
 ''' top folder that the sample's relative paths assume.
