@@ -44,3 +44,25 @@ Public Module SampleGame
     End Function
 
 End Module
+
+''' <summary>
+''' The forms keep their controls and handlers Friend or Private, as the designer makes them, so
+''' the tests reach them by name.
+''' </summary>
+Public Module FormAccess
+
+    Private Const ANY_MEMBER As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+
+    Public Function member(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().InvokeMember(name, ANY_MEMBER Or Reflection.BindingFlags.GetProperty Or Reflection.BindingFlags.GetField, Nothing, target, Nothing)
+    End Function
+
+    Public Function invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().InvokeMember(name, ANY_MEMBER Or Reflection.BindingFlags.InvokeMethod, Nothing, target, args)
+    End Function
+
+    Public Function settings() As Configuration.ApplicationSettingsBase
+        Return GetType(clsMain).Assembly.GetType("LAWST.My.MySettings").GetProperty("Default", ANY_MEMBER).GetValue(Nothing, Nothing)
+    End Function
+
+End Module
