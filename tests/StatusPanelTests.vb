@@ -1,0 +1,39 @@
+Imports System.Windows.Forms.DataVisualization.Charting
+
+''' <summary>
+''' The status panels that frmMain shows for a clicked unit, log node, arc or pipeline, drawn from
+''' the results of the days run.
+''' </summary>
+Public Class StatusPanelTests
+
+    <Fact>
+    Public Sub PanelsChartTheHistoryOfTheAdjudicatedDays()
+        Dim dm = openGame()
+        dm.performSupplyAdjudication(1)
+
+        Dim unitPanel As New ucUnitInfo
+        unitPanel.displayUnit(dm.Units("BDE_1"))
+        Dim fuel As Series = CType(member(unitPanel, "ChartDaysOfSupply"), Chart).Series("FUEL")
+        Dim rows = dm.ResultDataSet.UnitHistory.Where(Function(u) u.UnitName = "BDE_1" AndAlso u.SupplyType = "FUEL").OrderBy(Function(u) u.Day).ToList()
+        Assert.Equal(dm.GameDuration, fuel.Points.Count)
+        Assert.Equal(rows.Select(Function(u) u.OnHandDOS), fuel.Points.Select(Function(p) p.YValues(0)))
+        Assert.Equal(rows.Select(Function(u) CDbl(u.Day)), fuel.Points.Select(Function(p) p.XValue))
+
+        Dim logNodePanel As New ucLogNodeInfo
+        logNodePanel.displayLogNode(dm.LogNodes("DEPOT_LN"))
+        Dim limitingFactor As Series = CType(member(logNodePanel, "ChartLimfac"), Chart).Series.Single()
+        Assert.Equal(dm.GameDuration, limitingFactor.Points.Count)
+
+        Dim arcPanel As New ucArcInfo
+        arcPanel.displayArc(dm.Arcs("FRONT_ROAD"))
+        Dim traffic As Series = CType(member(arcPanel, "ChartUtilization"), Chart).Series("Traffic")
+        Assert.Equal(3000.0, traffic.Points.First(Function(p) p.XValue = 0).YValues(0))
+
+        Dim pipelinePanel As New ucPipelineInfo
+        pipelinePanel.displayPipeline(dm.Pipelines("HILL_LINE"))
+        Dim flow As Series = CType(member(pipelinePanel, "ChartUtilization"), Chart).Series.Single()
+        Assert.Equal("HILL_LINE", flow.Name)
+        Assert.Equal(dm.GameDuration, flow.Points.Count)
+    End Sub
+
+End Class
