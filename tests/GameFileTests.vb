@@ -75,4 +75,20 @@ Public Class GameFileTests
         Assert.Contains(Enumerations.clsEnumerations.eNetworkMode.HIGHWAY, again.TransAssetTypes("SHIP").Configurations.First(Function(c) c.Name = "STANDARD").DomainExclusions)
     End Sub
 
+    <Fact>
+    Public Sub ABadRowShowsTheErrorWindowWhereAcceptKeepsTheGameAndRejectDropsIt()
+        goToTopFolder()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lawst-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim badNodes As String = folder & "/nodes.csv"
+        IO.File.WriteAllText(badNodes, IO.File.ReadAllText("tests/data/sample/nodes.csv") & "BROKEN,,north,-97,LAND" & vbLf)
+        Dim badConfig As String = folder & "/bad.csv"
+        IO.File.WriteAllText(badConfig, IO.File.ReadAllText(CONFIG).Replace("tests/data/sample/nodes.csv", badNodes))
+        Dim errors As String = Nothing
+        Dim dm = openGame(badConfig, "btnAccept", errors)
+        Assert.Contains("north: Nodes defined on row 7 has a Latitude field that is not a number", errors)
+        Assert.Equal(5, dm.Nodes.Count)
+        openGame(badConfig, "btnCancel")
+    End Sub
+
 End Class

@@ -8,21 +8,42 @@ Public Module SampleGame
 
     Public Const CONFIG As String = "tests/data/sample/sample.csv"
 
-    Public Function openGame(Optional ByVal configFile As String = CONFIG) As clsDataManager
+    Public Sub goToTopFolder()
         Dim folder As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
         Do Until IO.File.Exists(IO.Path.Combine(folder.FullName, CONFIG))
             folder = folder.Parent
         Loop
         Environment.CurrentDirectory = folder.FullName
+    End Sub
+
+    ''' <summary>
+    ''' parseConfigFile shows its error window modally when a file has problems. It runs on a
+    ''' thread of its own here. Without an answer such a window fails the test; with one
+    ''' (btnAccept or btnCancel) the test clicks it, and errorText gets what the window showed.
+    ''' </summary>
+    Public Function openGame(Optional ByVal configFile As String = CONFIG, Optional ByVal answer As String = Nothing, Optional ByRef errorText As String = Nothing) As clsDataManager
+        goToTopFolder()
         clsMain.createNewDataManager()
-        ' parseConfigFile shows its error window modally when a file has problems. It runs on a
-        ' thread of its own here, so such a window fails the test instead of waiting for a click.
         Dim parsed As Boolean
         Dim parser As New Threading.Thread(Sub() parsed = clsMain.dataManager.parseConfigFile(configFile))
         parser.IsBackground = True
         parser.Start()
-        Assert.True(parser.Join(60000), "parsing " & configFile & " showed a message box")
-        Assert.True(parsed, "parseConfigFile refused " & configFile)
+        Dim waited As New Stopwatch
+        waited.Start()
+        Do Until parser.Join(100)
+            Assert.True(waited.ElapsedMilliseconds < 60000, "parsing " & configFile & " did not finish")
+            Dim errorWindow = Application.OpenForms.OfType(Of frmErrorMessages).FirstOrDefault(Function(f) f.Visible)
+            If errorWindow IsNot Nothing Then
+                Assert.True(answer IsNot Nothing, "parsing " & configFile & " showed the error window")
+                Dim shown As String = Nothing
+                errorWindow.Invoke(Sub()
+                                       shown = member(errorWindow, "txtMessages").Text
+                                       member(errorWindow, answer).PerformClick()
+                                   End Sub)
+                errorText = shown
+            End If
+        Loop
+        Assert.Equal(answer Is Nothing OrElse answer = "btnAccept", parsed)
         Return clsMain.dataManager
     End Function
 
