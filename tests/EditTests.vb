@@ -1,0 +1,70 @@
+''' <summary>
+''' Editing a game: removal clean-up in clsDataManager, an edit control's own handlers, and a new
+''' game from dialogNewGame, each saved and opened again.
+''' </summary>
+Public Class EditTests
+
+    <Fact>
+    Public Sub RemovingANodeOrASupplyTypeCleansUpWhatUsedIt()
+        Dim dm = openGame()
+        dm.Nodes.Remove("DEPOT_NODE")
+        Assert.Equal({"SEA_LANE"}, dm.Arcs.Select(Function(a) a.Name))
+
+        Dim ammo = dm.SupplyTypes("AMMO")
+        dm.SupplyTypes.Remove(ammo)
+        Assert.DoesNotContain(dm.ConsumptionClasses("BRIGADE").Requirements, Function(r) r.SupplyType.Name = "AMMO")
+        Assert.Equal(0.0, dm.LogNodes("DEPOT_LN").LogNodeScript.getStorageBySupplyType(0, ammo))
+        Assert.Equal(0.0, dm.TransAssetTypes("TRUCK").Configurations.First(Function(c) c.Name = "STANDARD")(ammo))
+        Assert.Null(dm.Units("BDE_1").UnitScript.getSupplyingLogNodeBySupplyType(0, ammo))
+        Assert.DoesNotContain(dm.ScriptedSorties, Function(s) s.SupplyType.Name = "AMMO")
+        Assert.Equal(2, dm.Pipelines.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AUnitsSupplierChangedInItsEditControlAndPropagatedIsSaved()
+        Dim dm = openGame()
+        Dim edit As New ucUnitEditControl(False)
+        invoke(edit, "setDataSources")
+        invoke(edit, "populate", dm.Units("BDE_2"))
+        Dim grid As DataGridView = member(edit, "supplyTypeDataGridView")
+        Dim foodRow = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("supplyType").Value Is dm.SupplyTypes("FOOD"))
+        Assert.Equal("DEPOT_LN", foodRow.Cells("supplyingUnit").Value)
+        foodRow.Cells("supplyingUnit").Value = "PORT_LN"
+        invoke(edit, "supplyTypeDataGridView_CellEndEdit", grid, New DataGridViewCellEventArgs(foodRow.Cells("supplyingUnit").ColumnIndex, foodRow.Index))
+        invoke(edit, "btnPropagateResupply_Click", edit, EventArgs.Empty)
+        Assert.Equal("PORT_LN", dm.Units("BDE_2").UnitScript.getSupplyingLogNodeBySupplyType(4, dm.SupplyTypes("FOOD")).Name)
+
+        Dim savedConfig As String = moveGameToTempFolder(dm)
+        dm.saveAllFiles()
+        Dim again = openGame(savedConfig)
+        For d = 0 To 4
+            Assert.Equal("PORT_LN", again.Units("BDE_2").UnitScript.getSupplyingLogNodeBySupplyType(d, again.SupplyTypes("FOOD")).Name)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ANewGameFromTheDialogIsSavedAndOpensAgain()
+        goToTopFolder()
+        clsMain.createNewDataManager()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lawst-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Using dialog As New dialogNewGame
+            member(dialog, "txtName").Text = "Fresh"
+            member(dialog, "txtFolder").Text = folder
+            invoke(dialog, "OK_Button_Click", dialog, EventArgs.Empty)
+        End Using
+        Dim dm = clsMain.dataManager
+        Assert.Equal("Fresh", dm.GameName)
+        Dim map As New clsMap With {.Name = "Area"}
+        map.ImageFileName = "tests/data/sample/images/theater.png"
+        dm.Maps.Add(map)
+        dm.Nodes.Add(New clsNode("CROSSING", -97.0, 32.0, Enumerations.clsEnumerations.eGameObjectDomain.LAND))
+        dm.saveAllFiles()
+        Dim errors As String = Nothing
+        Dim again = openGame(dm.ConfigurationFilename, "btnAccept", errors)
+        Assert.Equal("Fresh", again.GameName)
+        Assert.Equal(32.0, again.Nodes("CROSSING").Latitude)
+        Assert.True(again.Maps.Contains("Area"))
+    End Sub
+
+End Class
