@@ -148,6 +148,9 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
+        ' Mono's ToolStripPanel does not grow to hold its rows, so the toolbars' height is set here.
+        ToolStripContainer1.TopToolStripPanel.AutoSize = False
+        ToolStripContainer1.TopToolStripPanel.Height = ToolStripContainer1.TopToolStripPanel.Rows.Last.Bounds.Bottom
         updateMruList()
         Me.MapControl.IconSize = 32
 
