@@ -36,6 +36,12 @@ Partial Public Class frmResultViewer
         Me.PipelineHistoryBindingSource.DataSource = _
                                 clsMain.dataManager.ResultDataSet.PipelineHistory
 
+        ' Mono drops a relation DataMember that the designer sets before its source's DataSource,
+        ' so the request-detail sources get theirs again once the requests are bound.
+        Me.BindingSourceFKTransport.DataMember = "SupplyRequests_TransportDeliveries"
+        Me.BindingSourceFKPipeline.DataMember = "FK_SupplyRequests_PipelineDeliveries"
+        Me.BindingSourceFKScriptedIncrement.DataMember = "FK_SupplyRequests_ScriptedIncrementDeliveries"
+
 
     End Sub
 
