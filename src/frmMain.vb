@@ -137,6 +137,7 @@ Public Class frmMain
         AddHandler clsMain.dataManager.SupplyTypes.supplyTypeRemoved, AddressOf removeSupplyType
         AddHandler clsMain.dataManager.TransAssetTypes.transAssetTypeRemoved, AddressOf removeTransAssetType
         AddHandler clsMain.dataManager.Units.unitRemoved, AddressOf removeUnit
+        AddHandler clsMain.dataManager.Units.unitAdded, AddressOf unitAdded
 
         ' Maps are added back one at a time through addMap as the new data arrives.
         tsbComboMaps.Items.Clear()
@@ -369,6 +370,15 @@ Public Class frmMain
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' A unit's icon opens its panels when clicked, and a drag with the left button moves it.
+    ''' </summary>
+    Private Sub unitAdded(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim unit As clsUnit = DirectCast(sender, clsUnit)
+        AddHandler unit.Icon.Click, AddressOf unitIcon_Click
+        AddHandler unit.Icon.MouseMove, AddressOf icon_MouseMove
     End Sub
 
     Public Sub unitIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
