@@ -138,6 +138,8 @@ Public Class frmMain
         AddHandler clsMain.dataManager.TransAssetTypes.transAssetTypeRemoved, AddressOf removeTransAssetType
         AddHandler clsMain.dataManager.Units.unitRemoved, AddressOf removeUnit
         AddHandler clsMain.dataManager.Units.unitAdded, AddressOf unitAdded
+        ' The configuration form shows the current game, so it follows each new data manager.
+        frm_editConfiguration.setDataSources(clsMain.dataManager)
 
         ' Maps are added back one at a time through addMap as the new data arrives.
         tsbComboMaps.Items.Clear()
