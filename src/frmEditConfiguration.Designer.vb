@@ -431,7 +431,7 @@ Partial Class frmEditConfiguration
         '
         'txtUnitScripts
         '
-        Me.txtUnitScripts.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bs_dataManager, "UnitsFilename", True))
+        Me.txtUnitScripts.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bs_dataManager, "UnitScriptsFilename", True))
         Me.txtUnitScripts.Location = New System.Drawing.Point(180, 381)
         Me.txtUnitScripts.Name = "txtUnitScripts"
         Me.txtUnitScripts.Size = New System.Drawing.Size(281, 20)
@@ -485,7 +485,7 @@ Partial Class frmEditConfiguration
         '
         'txtTransAssets
         '
-        Me.txtTransAssets.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bs_dataManager, "SupplyTypesFilename", True))
+        Me.txtTransAssets.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.bs_dataManager, "TransAssetTypesFilename", True))
         Me.txtTransAssets.Location = New System.Drawing.Point(180, 329)
         Me.txtTransAssets.Name = "txtTransAssets"
         Me.txtTransAssets.Size = New System.Drawing.Size(281, 20)

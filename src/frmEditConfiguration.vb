@@ -178,6 +178,13 @@ Public Class frmEditConfiguration
                 MsgBox("Error writing weather file. (" + ex.ToString + ")")
             End Try
         End If
+        If Not IO.File.Exists(dm.ConfigurationFilename) Then
+            Try
+                clsConfigurationWriter.writeConfigurationToCSV()
+            Catch ex As Exception
+                MsgBox("Error writing configuration file. (" + ex.ToString + ")")
+            End Try
+        End If
         ' Taken from the old data manager before it is replaced, because the new one starts
         ' without it.
         configFilename = dm.ConfigurationFilename

@@ -67,4 +67,24 @@ Public Class EditTests
         Assert.True(again.Maps.Contains("Area"))
     End Sub
 
+    <Fact>
+    Public Sub ConfigurationAcceptWritesTheMissingFilesAndOpensTheGame()
+        goToTopFolder()
+        clsMain.createNewDataManager()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lawst-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        clsMain.dataManager.createNewGame("Configured", folder)
+        answerErrorWindow(Sub()
+                              Dim config As New frmEditConfiguration
+                              config.setDataSources(clsMain.dataManager)
+                              config.Show()
+                              member(config, "updownGameDuration").Value = 3
+                              invoke(config, "btnAccept_Click", config, EventArgs.Empty)
+                          End Sub, "btnAccept")
+        Assert.True(IO.File.Exists(folder & "/Configured"))
+        Assert.True(IO.File.Exists(folder & "/unitScripts.csv"))
+        Assert.Equal("Configured", clsMain.dataManager.GameName)
+        Assert.Equal(3, clsMain.dataManager.GameDuration)
+    End Sub
+
 End Class

@@ -17,34 +17,42 @@ Public Module SampleGame
     End Sub
 
     ''' <summary>
-    ''' parseConfigFile shows its error window modally when a file has problems. It runs on a
-    ''' thread of its own here. Without an answer such a window fails the test; with one
-    ''' (btnAccept or btnCancel) the test clicks it, and errorText gets what the window showed.
+    ''' parseConfigFile shows its error window modally when a file has problems; answer is
+    ''' btnAccept or btnCancel for a test that expects the window, and errorText gets its text.
     ''' </summary>
     Public Function openGame(Optional ByVal configFile As String = CONFIG, Optional ByVal answer As String = Nothing, Optional ByRef errorText As String = Nothing) As clsDataManager
         goToTopFolder()
         clsMain.createNewDataManager()
         Dim parsed As Boolean
-        Dim parser As New Threading.Thread(Sub() parsed = clsMain.dataManager.parseConfigFile(configFile))
-        parser.IsBackground = True
-        parser.Start()
-        Dim waited As New Stopwatch
-        waited.Start()
-        Do Until parser.Join(100)
-            Assert.True(waited.ElapsedMilliseconds < 60000, "parsing " & configFile & " did not finish")
-            Dim errorWindow = Application.OpenForms.OfType(Of frmErrorMessages).FirstOrDefault(Function(f) f.Visible)
-            If errorWindow IsNot Nothing Then
-                Assert.True(answer IsNot Nothing, "parsing " & configFile & " showed the error window")
-                Dim shown As String = Nothing
-                errorWindow.Invoke(Sub()
-                                       shown = member(errorWindow, "txtMessages").Text
-                                       member(errorWindow, answer).PerformClick()
-                                   End Sub)
-                errorText = shown
-            End If
-        Loop
+        errorText = answerErrorWindow(Sub() parsed = clsMain.dataManager.parseConfigFile(configFile), answer)
         Assert.Equal(answer Is Nothing OrElse answer = "btnAccept", parsed)
         Return clsMain.dataManager
+    End Function
+
+    ''' <summary>
+    ''' Runs a step that may open frmErrorMessages modally on a thread of its own. Without an
+    ''' answer such a window fails the test; with one the test clicks it and gets back the text
+    ''' that the window showed.
+    ''' </summary>
+    Public Function answerErrorWindow(ByVal stepToRun As Action, ByVal answer As String) As String
+        Dim errorText As String = Nothing
+        Dim runner As New Threading.Thread(Sub() stepToRun())
+        runner.IsBackground = True
+        runner.Start()
+        Dim waited As New Stopwatch
+        waited.Start()
+        Do Until runner.Join(100)
+            Assert.True(waited.ElapsedMilliseconds < 60000, "the step did not finish: " & String.Join(" | ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Text & " " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))))
+            Dim errorWindow = Application.OpenForms.OfType(Of frmErrorMessages).FirstOrDefault(Function(f) f.Visible)
+            If errorWindow IsNot Nothing Then
+                Assert.True(answer IsNot Nothing, "the step showed the error window")
+                errorWindow.Invoke(Sub()
+                                       errorText = member(errorWindow, "txtMessages").Text
+                                       member(errorWindow, answer).PerformClick()
+                                   End Sub)
+            End If
+        Loop
+        Return errorText
     End Function
 
     ''' <summary>
