@@ -25,7 +25,12 @@ Public Class ucTransAssetTypeEditControl
     ''' </summary>
     Friend Sub setDataSources()
         'set data sources
+        ' Mono drops the DataMember that the designer sets before bs_configurations' DataSource,
+        ' so the configurations are bound again once the asset types are there.
+        Me.bs_configurations.DataSource = Nothing
         Me.bs_transAssetTypes.DataSource = clsMain.dataManager.TransAssetTypes
+        Me.bs_configurations.DataMember = "Configurations"
+        Me.bs_configurations.DataSource = Me.bs_transAssetTypes
         ' The combo lists the enum values themselves, which the constructor binds through
         ' SelectedItem to the type's category.
         Me.comboCategory.DataSource = [Enum].GetValues(GetType(clsEnumerations.eTransAssetCategory))

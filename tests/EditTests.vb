@@ -87,4 +87,37 @@ Public Class EditTests
         Assert.Equal(3, clsMain.dataManager.GameDuration)
     End Sub
 
+    <Fact>
+    Public Sub EachKindOfObjectOpensItsEditControlWithItsValues()
+        goToTopFolder()
+        clsMain.createNewDataManager()
+        clsMain.f_formMain = New frmMain
+        Dim form = clsMain.f_formMain
+        form.Show()
+        invoke(form, "loadFileFromCSV", CONFIG)
+        Dim dm = clsMain.dataManager
+        Dim objects As New Dictionary(Of clsGameObject, String) From {
+            {dm.Arcs("FRONT_ROAD"), "ucArcEditControl"}, {dm.Maps("Port"), "ucMapEditControl"},
+            {dm.Nodes("PORT_NODE"), "ucNodeEditControl"}, {dm.Units("BDE_1"), "ucUnitEditControl"},
+            {dm.Units("DEPOT_LN"), "ucLogNodeEditControl"}, {dm.Pipelines("HILL_LINE"), "ucPipelineEditControl"},
+            {dm.ConsumptionClasses("BRIGADE"), "ucConsumptionClassEditControl"}, {dm.Postures("DEFEND"), "ucPostureEditControl"},
+            {dm.SupplyPrioritizationClasses("MAIN_EFFORT"), "ucPriorityClassEditControl"}, {dm.SupplyTypes("FUEL"), "ucSupplyTypeEditControl"},
+            {dm.TransAssetTypes("SHIP"), "ucTransAssetTypeEditControl"}, {dm.ScriptedSorties(0), "ucScriptedSortieEditControl"},
+            {dm.Weather, "ucWeatherEditControl"}}
+        For Each entry In objects
+            invoke(form, "populateInfoPanel", CType(entry.Key, clsGameObject))
+            Application.DoEvents()
+            Dim editControl As Control = member(form, "currentEditControl")
+            Assert.Equal(entry.Value, editControl.GetType().Name)
+            Dim texts = descendants(editControl).Select(Function(c) c.Text).ToList()
+            If Not TypeOf entry.Key Is clsScriptedSortie AndAlso Not TypeOf entry.Key Is clsWeather Then Assert.Contains(entry.Key.Name, texts)
+        Next
+        form.Close()
+        clsMain.f_formMain = Nothing
+    End Sub
+
+    Private Shared Function descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(descendants(c)))
+    End Function
+
 End Class
