@@ -112,6 +112,7 @@ Public Class clsLogNode
     ''' <remarks></remarks>
     Public Function getLogNodeSupplyRequests() As System.Collections.Generic.List(Of clsSupplyRequest)
         Dim requests As New List(Of clsSupplyRequest)
+        Dim consumption As Dictionary(Of clsSupplyType, Double) = getSingleDayConsumption()
         For Each supplyCapacityPair In LogNodeScript.getStorages(Day)
             Dim supplyType As clsSupplyType = supplyCapacityPair.Key
             Dim storageCapacity As Double = supplyCapacityPair.Value
@@ -119,7 +120,7 @@ Public Class clsLogNode
             Dim amount As Double = storageCapacity - Me.onHand(supplyType)
             ' request amount of supply to fill storage
             If amount > 0 Then
-                requests.Add(New clsSupplyRequest(Me, supplyType, amount, Me.c_supplyRequestLevel.Item(supplyCapacityPair.Key), If(getSingleDayConsumption.ContainsKey(supplyType), getSingleDayConsumption(supplyType), 0.0)))
+                requests.Add(New clsSupplyRequest(Me, supplyType, amount, Me.c_supplyRequestLevel.Item(supplyCapacityPair.Key), If(consumption.ContainsKey(supplyType), consumption(supplyType), 0.0)))
             End If
         Next
         Return requests
