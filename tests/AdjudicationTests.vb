@@ -4,10 +4,6 @@
 ''' </summary>
 Public Class AdjudicationTests
 
-    Private Shared Function request(ByVal dm As clsDataManager, ByVal day As Integer, ByVal unit As String, ByVal supplyType As String) As ResultDataSet.SupplyRequestsRow
-        Return dm.ResultDataSet.SupplyRequests.First(Function(r) r.Day = day AndAlso r.OriginatingUnit = unit AndAlso r.SupplyType = supplyType)
-    End Function
-
     <Fact>
     Public Sub ADayFillsRequestsAndTheFrontRoadTrafficLimitCutsTheFuel()
         Dim dm = openGame()

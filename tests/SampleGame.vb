@@ -55,6 +55,10 @@ Public Module SampleGame
         Return errorText
     End Function
 
+    Public Function request(ByVal dm As clsDataManager, ByVal day As Integer, ByVal unit As String, ByVal supplyType As String) As ResultDataSet.SupplyRequestsRow
+        Return dm.ResultDataSet.SupplyRequests.First(Function(r) r.Day = day AndAlso r.OriginatingUnit = unit AndAlso r.SupplyType = supplyType)
+    End Function
+
     ''' <summary>
     ''' Points the configuration and every data file at a new temporary folder, as
     ''' clsDataManager.createNewGame does, so that a save does not overwrite the sample.

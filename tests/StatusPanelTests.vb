@@ -46,19 +46,15 @@ Public Class StatusPanelTests
             Dim requests As BindingSource = member(viewer, "BindingSourceRequest")
             Assert.Equal(dm.ResultDataSet.SupplyRequests.Count, requests.Count)
             ' BDE_2's fuel came by pipeline and by truck.
-            requests.Position = requests.Find("ID", request(dm, "BDE_2", "FUEL").ID)
+            requests.Position = requests.Find("ID", request(dm, 0, "BDE_2", "FUEL").ID)
             Assert.Equal("Pipeline Deliveries (1)", member(viewer, "TabPagePiped").Text)
             Assert.Equal("Transport Deliveries (1)", member(viewer, "TabPageTrans").Text)
             Assert.Equal("Increments (0)", member(viewer, "TabPageIncrement").Text)
-            requests.Position = requests.Find("ID", request(dm, "BDE_1", "FOOD").ID)
+            requests.Position = requests.Find("ID", request(dm, 0, "BDE_1", "FOOD").ID)
             Assert.Equal("Increments (1)", member(viewer, "TabPageIncrement").Text)
             Assert.Equal(600.0, CType(member(viewer, "BindingSourceFKScriptedIncrement"), BindingSource).Current("DeliveredAmount"))
         End Using
         clsMain.f_formMain = Nothing
     End Sub
-
-    Private Shared Function request(ByVal dm As clsDataManager, ByVal unit As String, ByVal supplyType As String) As ResultDataSet.SupplyRequestsRow
-        Return dm.ResultDataSet.SupplyRequests.First(Function(r) r.Day = 0 AndAlso r.OriginatingUnit = unit AndAlso r.SupplyType = supplyType)
-    End Function
 
 End Class
