@@ -55,6 +55,8 @@ Public Class EditTests
         End Using
         Dim dm = clsMain.dataManager
         Assert.Equal("Fresh", dm.GameName)
+        ' A new game has no output folder; the results go to the test's own.
+        dm.OutputDirectory = folder & "/"
         Dim map As New clsMap With {.Name = "Area"}
         map.ImageFileName = "tests/data/sample/images/theater.png"
         dm.Maps.Add(map)
