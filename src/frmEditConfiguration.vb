@@ -13,6 +13,17 @@ Public Class frmEditConfiguration
         ' method to the data manager as soon as the selection changes. Formatting is on so the
         ' enum value is shown and bound as the enum.
         comboAdjMethod.DataBindings.Add("SelectedItem", bs_dataManager, "SupplyAdjudicationMethod", True, DataSourceUpdateMode.OnPropertyChanged)
+        comboMeasurementSystem.DataBindings.Add("SelectedItem", bs_dataManager, "MeasurementSystem", True, DataSourceUpdateMode.OnPropertyChanged)
+        ' The start month and day both show StartDayIndex. They write it when Accept validates
+        ' them, each with the other box's value.
+        With comboStartMonth.DataBindings.Add("SelectedItem", bs_dataManager, "StartDayIndex", True)
+            AddHandler .Format, Sub(s, e) e.Value = Functions.clsCalendarFunctions.monthStringFromDayIndex(e.Value)
+            AddHandler .Parse, Sub(s, e) e.Value = Functions.clsCalendarFunctions.dateStringToIndex(e.Value, updownStartDate.Value)
+        End With
+        With updownStartDate.DataBindings.Add("Value", bs_dataManager, "StartDayIndex", True)
+            AddHandler .Format, Sub(s, e) e.Value = CDec(Functions.clsCalendarFunctions.getDayFromIndex(e.Value))
+            AddHandler .Parse, Sub(s, e) e.Value = Functions.clsCalendarFunctions.dateStringToIndex(comboStartMonth.Text, e.Value)
+        End With
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
@@ -26,6 +37,13 @@ Public Class frmEditConfiguration
         ' The items are the boxed enum values themselves, which is what lets the SelectedItem
         ' binding store them straight into SupplyAdjudicationMethod.
         comboAdjMethod.DataSource = [Enum].GetValues(GetType(clsEnumerations.eTransportDeliveryModel))
+        comboMeasurementSystem.DataSource = [Enum].GetValues(GetType(clsEnumerations.eMeasurementSystem))
+        comboStartMonth.DataSource = {"JAN", "FEB", "MAR", "APR", "MAY", "JUN", "JUL", "AUG", "SEP", "OCT", "NOV", "DEC"}
+    End Sub
+
+    ' Mono's bindings of SelectedItem wait for no change event, so the chosen item is written here.
+    Private Sub combo_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles comboAdjMethod.SelectionChangeCommitted, comboMeasurementSystem.SelectionChangeCommitted
+        CType(sender, ComboBox).DataBindings("SelectedItem").WriteValue()
     End Sub
 
     'Hide instead of close...////////////////////////////////////////////////
@@ -33,7 +51,8 @@ Public Class frmEditConfiguration
 
         ' Only a user close is turned into a hide. Other close reasons, such as application exit
         ' or Windows shutdown, are let through so the form does not block them.
-        If e.CloseReason = CloseReason.UserClosing Then
+        ' A modal form closed by the user is hidden, not disposed, so that close is let through.
+        If e.CloseReason = CloseReason.UserClosing AndAlso Not Me.Modal Then
             e.Cancel = True
             Me.Hide()
         End If
@@ -46,7 +65,7 @@ Public Class frmEditConfiguration
 
         ' Nothing is rolled back here. A changed adjudication method is already in the data
         ' manager, and unvalidated text box edits stay in the hidden form until a later Accept.
-        Me.Hide()
+        endDialog(DialogResult.Cancel)
 
     End Sub
 
@@ -178,13 +197,12 @@ Public Class frmEditConfiguration
                 MsgBox("Error writing weather file. (" + ex.ToString + ")")
             End Try
         End If
-        If Not IO.File.Exists(dm.ConfigurationFilename) Then
-            Try
-                clsConfigurationWriter.writeConfigurationToCSV()
-            Catch ex As Exception
-                MsgBox("Error writing configuration file. (" + ex.ToString + ")")
-            End Try
-        End If
+        ' The configuration is always written, so that the reload reads what was set here.
+        Try
+            clsConfigurationWriter.writeConfigurationToCSV()
+        Catch ex As Exception
+            MsgBox("Error writing configuration file. (" + ex.ToString + ")")
+        End Try
         ' Taken from the old data manager before it is replaced, because the new one starts
         ' without it.
         configFilename = dm.ConfigurationFilename
@@ -198,7 +216,15 @@ Public Class frmEditConfiguration
             dataManager.parseConfigFile(configFilename)
         End With
 
-        Me.Hide()
+        endDialog(DialogResult.OK)
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a modal form ended by Hide() leaves its owner disabled; a DialogResult ends it
+    ''' hidden as well.
+    ''' </summary>
+    Private Sub endDialog(ByVal result As DialogResult)
+        If Me.Modal Then Me.DialogResult = result Else Me.Hide()
     End Sub
 
     Private Sub btnArcs_Click(sender As Object, e As EventArgs) Handles btnArcs.Click

@@ -47,11 +47,19 @@ Public Class frmErrorMessages
         b_changesAccepted = True
         ' Hide rather than close, so the form stays undisposed and the caller can still read
         ' ChangesAccepted.
-        Me.Hide()
+        endDialog()
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         b_changesAccepted = False
-        Me.Hide()
+        endDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a modal form ended by Hide() leaves its owner disabled; a DialogResult ends it
+    ''' hidden as well.
+    ''' </summary>
+    Private Sub endDialog()
+        If Me.Modal Then Me.DialogResult = DialogResult.OK Else Me.Hide()
     End Sub
 End Class

@@ -182,24 +182,7 @@ Public Class frmMain
             clsMain.createNewDataManager()
 
             If clsMain.dataManager.parseConfigFile(fileName) = True Then
-                Me.MapControl.Visible = True
-                ' Selecting index 0 fires tsbComboMaps_Changed, which hands the first map to the
-                ' map control. With no maps, nothing is selected.
-                If tsbComboMaps.Items.Count > 0 Then
-                    Me.MapControl.Visible = True
-                    Me.tsbComboMaps.SelectedIndex = 0
-                End If
-
-                uc_GameObjectSummaryView.comboGameObject.SelectedItem = Nothing
-
-                SaveToolStripMenuItem.Enabled = True
-
-                Me.Text = "Logistics Analytical and Wargaming Support Tool (LAWST) - " & clsMain.dataManager.GameName
-
-                ' Every successful load starts at day 0. dayHasChanged then refreshes the toolbar,
-                ' the weather labels, the edit permissions and the map.
-                clsMain.informDataDayHasChanged(0)
-                Call dayHasChanged()
+                Call showLoadedGame()
             Else
                 ' A failed parse is replaced with a second empty manager, so no partly loaded data
                 ' stays in use.
@@ -211,6 +194,31 @@ Public Class frmMain
             Call recentFile(fileName)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the game that the data manager has just parsed: after File > Open, and after the
+    ''' configuration form's Accept has reloaded it.
+    ''' </summary>
+    Private Sub showLoadedGame()
+        Me.MapControl.Visible = True
+        ' Selecting index 0 fires tsbComboMaps_Changed, which hands the first map to the
+        ' map control. With no maps, nothing is selected.
+        If tsbComboMaps.Items.Count > 0 Then
+            Me.MapControl.Visible = True
+            Me.tsbComboMaps.SelectedIndex = 0
+        End If
+
+        uc_GameObjectSummaryView.comboGameObject.SelectedItem = Nothing
+
+        SaveToolStripMenuItem.Enabled = True
+
+        Me.Text = "Logistics Analytical and Wargaming Support Tool (LAWST) - " & clsMain.dataManager.GameName
+
+        ' Every successful load starts at day 0. dayHasChanged then refreshes the toolbar,
+        ' the weather labels, the edit permissions and the map.
+        clsMain.informDataDayHasChanged(0)
+        Call dayHasChanged()
     End Sub
     Public Sub toggleAllUserControlVisibility(ByVal isVisible As Boolean)
         uc_ArcStatusControl.Visible = isVisible
@@ -1088,7 +1096,14 @@ Public Class frmMain
     ''' </summary>
     Public Sub showConfigurationDialog()
         frm_editConfiguration.bs_dataManager.ResetBindings(False)
-        frm_editConfiguration.ShowDialog()
+        If frm_editConfiguration.ShowDialog() = DialogResult.OK Then
+            ' Accept has reloaded the game into a new data manager, so nothing of the old one
+            ' stays on screen.
+            Call toggleAllUserControlVisibility(False)
+            Me.tabPageEdit.Controls.Clear()
+            uc_currentEditControl = Nothing
+            Call showLoadedGame()
+        End If
     End Sub
 
     ''' <summary>

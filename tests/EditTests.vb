@@ -90,13 +90,45 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub ConfigurationAcceptSavesTheEditsAndTheMainWindowShowsTheReloadedGame()
+        Dim savedConfig As String = moveGameToTempFolder(openGame())
+        clsMain.dataManager.saveAllFiles()
+        clsMain.f_formMain = New frmMain
+        Dim form = clsMain.f_formMain
+        form.Show()
+        invoke(form, "loadFileFromCSV", savedConfig)
+        answerModalForm(Of frmEditConfiguration)("btnAccept", Sub(config)
+                                                                   Assert.Equal("MAR", member(config, "comboStartMonth").Text)
+                                                                   member(config, "updownGameDuration").Value = 7
+                                                                   member(config, "comboStartMonth").SelectedItem = "JUN"
+                                                                   member(config, "updownStartDate").Value = 15
+                                                                   member(config, "comboMeasurementSystem").SelectedItem = Enumerations.clsEnumerations.eMeasurementSystem.CUSTOMARY
+                                                                   invoke(config, "combo_SelectionChangeCommitted", member(config, "comboMeasurementSystem"), EventArgs.Empty)
+                                                               End Sub)
+        form.showConfigurationDialog()
+        Assert.True(form.Enabled)
+        Assert.Equal("Day 0 of 6 (JUN 15)", member(form, "tstbCurrentDay").Text)
+        Assert.Equal("Theater", member(form, "tsbComboMaps").Text)
+        Assert.Contains("JUN,15", IO.File.ReadAllText(savedConfig))
+        Assert.Equal(Enumerations.clsEnumerations.eMeasurementSystem.CUSTOMARY, clsMain.dataManager.MeasurementSystem)
+        answerModalForm(Of frmEditConfiguration)(Nothing)
+        form.showConfigurationDialog()
+        Assert.True(form.Enabled)
+        answerModalForm(Of frmEditConfiguration)("btnCancel")
+        form.showConfigurationDialog()
+        Assert.True(form.Enabled)
+        form.Close()
+        clsMain.f_formMain = Nothing
+    End Sub
+
+    <Fact>
     Public Sub EachKindOfObjectOpensItsEditControlWithItsValues()
         goToTopFolder()
         clsMain.createNewDataManager()
         clsMain.f_formMain = New frmMain
         Dim form = clsMain.f_formMain
         form.Show()
-        invoke(form, "loadFileFromCSV", CONFIG)
+        invoke(form, "loadFileFromCSV", IO.Path.GetFullPath(CONFIG))
         Dim dm = clsMain.dataManager
         Dim objects As New Dictionary(Of clsGameObject, String) From {
             {dm.Arcs("FRONT_ROAD"), "ucArcEditControl"}, {dm.Maps("Port"), "ucMapEditControl"},

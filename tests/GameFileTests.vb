@@ -91,4 +91,17 @@ Public Class GameFileTests
         openGame(badConfig, "btnCancel")
     End Sub
 
+    <Fact>
+    Public Sub TheMainWindowWorksAgainAfterTheErrorWindowsAcceptOrCancel()
+        clsMain.createNewDataManager()
+        Using form As New frmMain
+            form.Show()
+            For Each answer In {"btnAccept", "btnCancel"}
+                answerModalForm(Of frmErrorMessages)(answer)
+                Assert.Equal(answer = "btnAccept", clsMain.showInputErrorMessages("Node defined on row 7 has a Latitude field that is not a number."))
+                Assert.True(form.Enabled)
+            Next
+        End Using
+    End Sub
+
 End Class

@@ -24,7 +24,9 @@ Public Module SampleGame
         goToTopFolder()
         clsMain.createNewDataManager()
         Dim parsed As Boolean
-        errorText = answerErrorWindow(Sub() parsed = clsMain.dataManager.parseConfigFile(configFile), answer)
+        ' Mono follows the backslashes of the <game>_OUTPUT\ folder that the parser makes only in a
+        ' full path; in a relative one it makes a folder named with them.
+        errorText = answerErrorWindow(Sub() parsed = clsMain.dataManager.parseConfigFile(IO.Path.GetFullPath(configFile)), answer)
         Assert.Equal(answer Is Nothing OrElse answer = "btnAccept", parsed)
         Return clsMain.dataManager
     End Function
@@ -54,6 +56,23 @@ Public Module SampleGame
         Loop
         Return errorText
     End Function
+
+    ''' <summary>
+    ''' For a step that shows a form of type T modally on this thread: once it is shown, prepare
+    ''' may change its boxes, then the named button is clicked, or with no name the form is closed
+    ''' as by its close box.
+    ''' </summary>
+    Public Sub answerModalForm(Of T As Form)(ByVal buttonName As String, Optional ByVal prepare As Action(Of T) = Nothing)
+        Dim clicker As New Timer With {.Interval = 100}
+        AddHandler clicker.Tick, Sub()
+                                     Dim shown = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                     If shown Is Nothing Then Return
+                                     clicker.Stop()
+                                     If prepare IsNot Nothing Then prepare(shown)
+                                     If buttonName Is Nothing Then shown.Close() Else CType(member(shown, buttonName), Button).PerformClick()
+                                 End Sub
+        clicker.Start()
+    End Sub
 
     Public Function request(ByVal dm As clsDataManager, ByVal day As Integer, ByVal unit As String, ByVal supplyType As String) As ResultDataSet.SupplyRequestsRow
         Return dm.ResultDataSet.SupplyRequests.First(Function(r) r.Day = day AndAlso r.OriginatingUnit = unit AndAlso r.SupplyType = supplyType)
