@@ -668,12 +668,6 @@ Public Class clsLogNode
     End Property
 
 
-    Public ReadOnly Property IsLogNode As Boolean
-        Get
-            Return True
-        End Get
-    End Property
-
     Property LogNodeScript() As clsLogNodeScript
         Get
             Return Me.c_logNodeScript

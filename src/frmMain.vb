@@ -452,6 +452,7 @@ Public Class frmMain
                 Call populateInfoPanel(DirectCast(gameObject, clsScriptedSortie))
             Case "clsWeatherLocation"
                 Dim uc_sea As ucWeatherEditControl = New ucWeatherEditControl()
+                AddHandler uc_sea.UserWarning, AddressOf showChildControlMessages
 
                 uc_sea.setUp()
 
@@ -489,6 +490,8 @@ Public Class frmMain
         If unit.IsLogNode Then
 
             Dim uc_logNode As ucLogNodeEditControl = New ucLogNodeEditControl
+
+            AddHandler uc_logNode.UserWarning, AddressOf showChildControlMessages
             uc_logNode.setDataSources()
 
             uc_logNode.populate(DirectCast(unit, clsLogNode))
@@ -500,6 +503,7 @@ Public Class frmMain
 
         Else
             Dim uc_unit As ucUnitEditControl = New ucUnitEditControl(False)
+            AddHandler uc_unit.UserWarning, AddressOf showChildControlMessages
             uc_unit.setDataSources()
             uc_unit.populate(unit)
             assignEditControl(uc_unit)
@@ -514,6 +518,7 @@ Public Class frmMain
 
     Public Sub populateInfoPanel(ByRef arc As clsArc)
         Dim uc_arc As ucArcEditControl = New ucArcEditControl()
+        AddHandler uc_arc.UserWarning, AddressOf showChildControlMessages
         uc_arc.setDataSources()
         uc_arc.populate(arc)
 
@@ -543,6 +548,7 @@ Public Class frmMain
 
     Public Sub populateInfoPanel(ByRef node As clsNode)
         Dim uc_node As ucNodeEditControl = New ucNodeEditControl()
+        AddHandler uc_node.UserWarning, AddressOf showChildControlMessages
         uc_node.setDataSources()
         uc_node.populate(node)
 
@@ -559,6 +565,7 @@ Public Class frmMain
 
     Public Sub populateInfoPanel(ByRef pipeline As clsPipeline)
         Dim uc_pipeline As ucPipelineEditControl = New ucPipelineEditControl()
+        AddHandler uc_pipeline.UserWarning, AddressOf showChildControlMessages
         uc_pipeline.setDataSources()
         uc_pipeline.populate(pipeline)
 
@@ -640,6 +647,7 @@ Public Class frmMain
 
     Public Sub populateInfoPanel(ByRef transAssetType As clsTransportationAssetType)
         Dim uc_tat As ucTransAssetTypeEditControl = New ucTransAssetTypeEditControl()
+        AddHandler uc_tat.UserWarning, AddressOf showChildControlMessages
         uc_tat.setDataSources()
         uc_tat.populate(transAssetType)
 
@@ -656,6 +664,7 @@ Public Class frmMain
 
     Public Sub populateInfoPanel(ByRef scriptedSortie As clsScriptedSortie)
         Dim uc_ss As ucScriptedSortieEditControl = New ucScriptedSortieEditControl()
+        AddHandler uc_ss.UserWarning, AddressOf showChildControlMessages
         uc_ss.setDataSources()
         uc_ss.populate(scriptedSortie)
 
@@ -1016,6 +1025,10 @@ Public Class frmMain
         TimerWarn.Start()
     End Sub
 
+    ''' <summary>
+    ''' Shows the map control's warnings and those of the edit controls, which populateInfoPanel
+    ''' joins here as it creates them.
+    ''' </summary>
     Private Sub showChildControlMessages(sender As Object, e As clsUserMessageEventArgs) Handles uc_MapControl.ev_UserWarning
         Call showStatus(e.Message)
 
@@ -1111,24 +1124,34 @@ Public Class frmMain
     ''' edit control. On a match, they redisplay whatever the control's binding source now has as
     ''' Current.
     ''' </summary>
+    ''' <summary>
+    ''' The collections tell no binding source of a removal, so a source whose position was on a
+    ''' removed last item throws on Current. This is what Current is once that position is brought
+    ''' back within the list.
+    ''' </summary>
+    Private Function currentAfterRemoval(ByVal bs As BindingSource) As clsGameObject
+        If bs.Count = 0 Then Return Nothing
+        Return bs(Math.Min(bs.Position, bs.Count - 1))
+    End Function
+
     Public Sub removeArc(arc As clsArc, e As System.EventArgs)
 
         If TypeOf uc_currentEditControl Is ucArcEditControl Then
             Dim arcEditControl As ucArcEditControl = DirectCast(uc_currentEditControl, ucArcEditControl)
 
             If arc.Name = arcEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(arcEditControl.bs_arcs.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(arcEditControl.bs_arcs))
             End If
         End If
     End Sub
 
-    Public Sub removeConsumptionClass(arc As clsArc, e As System.EventArgs)
+    Public Sub removeConsumptionClass(arc As clsConsumptionClass, e As System.EventArgs)
 
         If TypeOf uc_currentEditControl Is ucConsumptionClassEditControl Then
             Dim consumptionClassEditControl As ucConsumptionClassEditControl = DirectCast(uc_currentEditControl, ucConsumptionClassEditControl)
 
             If arc.Name = consumptionClassEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(consumptionClassEditControl.bs_consumptionClasses.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(consumptionClassEditControl.bs_consumptionClasses))
             End If
         End If
     End Sub
@@ -1163,7 +1186,7 @@ Public Class frmMain
             Dim uc_mapEditControl As ucMapEditControl = DirectCast(uc_currentEditControl, ucMapEditControl)
 
             If map.Name = uc_mapEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_mapEditControl.bs_maps.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_mapEditControl.bs_maps))
             End If
         End If
     End Sub
@@ -1174,7 +1197,7 @@ Public Class frmMain
             Dim uc_nodeEditControl As ucNodeEditControl = DirectCast(uc_currentEditControl, ucNodeEditControl)
 
             If node.Name = uc_nodeEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_nodeEditControl.bs_nodes.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_nodeEditControl.bs_nodes))
             End If
         End If
     End Sub
@@ -1184,7 +1207,7 @@ Public Class frmMain
             Dim uc_pipelineEditControl As ucPipelineEditControl = DirectCast(uc_currentEditControl, ucPipelineEditControl)
 
             If pipeline.Name = uc_pipelineEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_pipelineEditControl.bs_pipelines.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_pipelineEditControl.bs_pipelines))
             End If
         End If
     End Sub
@@ -1195,7 +1218,7 @@ Public Class frmMain
             Dim uc_postureEditControl As ucPostureEditControl = DirectCast(uc_currentEditControl, ucPostureEditControl)
 
             If posture.Name = uc_postureEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_postureEditControl.bs_postures.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_postureEditControl.bs_postures))
             End If
         End If
     End Sub
@@ -1206,7 +1229,7 @@ Public Class frmMain
             Dim uc_priorityClassEditControl As ucPriorityClassEditControl = DirectCast(uc_currentEditControl, ucPriorityClassEditControl)
 
             If spc.Name = uc_priorityClassEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_priorityClassEditControl.bs_supplyPrioritizationClasses.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_priorityClassEditControl.bs_supplyPrioritizationClasses))
             End If
         End If
     End Sub
@@ -1222,7 +1245,7 @@ Public Class frmMain
             Dim uc_supplyTypeEditControl As ucSupplyTypeEditControl = DirectCast(uc_currentEditControl, ucSupplyTypeEditControl)
 
             If supplyType.Name = uc_supplyTypeEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_supplyTypeEditControl.bs_supplyTypes.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_supplyTypeEditControl.bs_supplyTypes))
             End If
         End If
     End Sub
@@ -1232,7 +1255,7 @@ Public Class frmMain
             Dim uc_transAssetTypeEditControl As ucTransAssetTypeEditControl = DirectCast(uc_currentEditControl, ucTransAssetTypeEditControl)
 
             If transAsset.Name = uc_transAssetTypeEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_transAssetTypeEditControl.bs_transAssetTypes.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_transAssetTypeEditControl.bs_transAssetTypes))
             End If
         End If
     End Sub
@@ -1249,13 +1272,13 @@ Public Class frmMain
             Dim uc_unitEditControl As ucUnitEditControl = DirectCast(uc_currentEditControl, ucUnitEditControl)
 
             If unit.Name = uc_unitEditControl.lblName.Text Then
-                Me.populateInfoPanel(DirectCast(uc_unitEditControl.bs_units.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_unitEditControl.bs_units))
             End If
         ElseIf TypeOf uc_currentEditControl Is ucLogNodeEditControl Then
             Dim uc_logNodeEditControl As ucLogNodeEditControl = DirectCast(uc_currentEditControl, ucLogNodeEditControl)
 
             If unit.Name = uc_logNodeEditControl.LogNodeName Then
-                Me.populateInfoPanel(DirectCast(uc_logNodeEditControl.bs_logNodes.Current, clsGameObject))
+                Me.populateInfoPanel(currentAfterRemoval(uc_logNodeEditControl.bs_logNodes))
             End If
         End If
 

@@ -75,10 +75,9 @@ Public Class ucGameObjectSummaryView
         'units
         AddHandler clsMain.dataManager.Units.unitAdded, AddressOf refreshCombo
         AddHandler clsMain.dataManager.Units.unitRemoved, AddressOf refreshCombo
-        AddHandler clsMain.dataManager.Units.unitRemoved, AddressOf refreshCombo
-        'maps
-        AddHandler clsMain.dataManager.Maps.mapAdded, AddressOf refreshCombo
-        AddHandler clsMain.dataManager.Maps.mapRemoved, AddressOf refreshCombo
+        'supply types
+        AddHandler clsMain.dataManager.SupplyTypes.supplyTypeAdded, AddressOf refreshCombo
+        AddHandler clsMain.dataManager.SupplyTypes.supplyTypeRemoved, AddressOf refreshCombo
     End Sub
 
 #End Region
@@ -779,7 +778,9 @@ Public Class ucGameObjectSummaryView
                     Exit Sub
                 End If
 
-                Dim objSupplyType As New clsSupplyType
+                ' With no supply class (0, none of the enumeration's) the list can't show the new
+                ' row, so it starts with the first class, as a new arc starts at the first node.
+                Dim objSupplyType As New clsSupplyType(Enumerations.clsEnumerations.eSupplyClass.CLASS_I, False, 0)
                 objSupplyType.Name = s_name
 
                 objData.SupplyTypes.Add(objSupplyType)
@@ -830,6 +831,9 @@ Public Class ucGameObjectSummaryView
     End Sub
 
     Public Sub refreshCombo()
+        ' The collections tell no binding of a removal, so the grid's position would stay on a
+        ' removed last row; a refresh brings it back within the list before the grid is rebound.
+        If DataGridView1.DataSource IsNot Nothing Then CType(DataGridView1.BindingContext(DataGridView1.DataSource), CurrencyManager).Refresh()
         comboGameObject_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 

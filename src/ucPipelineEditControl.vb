@@ -49,7 +49,9 @@ Public Class ucPipelineEditControl
     End Property
 #End Region
 #Region "fromunit index changed"
-    Private Sub comboFromUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboFromLogNode.SelectedIndexChanged
+    ' Both unit handlers run on the user's choice only: populate resets the combos' lists, which
+    ' selects their first items before the bindings show the pipeline's own units.
+    Private Sub comboFromUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboFromLogNode.SelectionChangeCommitted
         Dim pipeline As clsPipeline = DirectCast(bs_pipelines.Current, clsPipeline)
         Dim unit As clsUnit = dataManager.Units(comboFromLogNode.Text)
         pipeline.FromLogNode = CType(unit, clsLogNode)
@@ -64,7 +66,7 @@ Public Class ucPipelineEditControl
     End Sub
 #End Region
 #Region "tounit index changed"
-    Private Sub comboToUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboToUnit.SelectedIndexChanged
+    Private Sub comboToUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboToUnit.SelectionChangeCommitted
         Dim pipeline As clsPipeline = DirectCast(bs_pipelines.Current, clsPipeline)
         Dim unit As clsUnit = dataManager.Units(comboToUnit.Text)
         pipeline.ToUnit = unit

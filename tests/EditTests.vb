@@ -93,10 +93,7 @@ Public Class EditTests
     Public Sub ConfigurationAcceptSavesTheEditsAndTheMainWindowShowsTheReloadedGame()
         Dim savedConfig As String = moveGameToTempFolder(openGame())
         clsMain.dataManager.saveAllFiles()
-        clsMain.f_formMain = New frmMain
-        Dim form = clsMain.f_formMain
-        form.Show()
-        invoke(form, "loadFileFromCSV", savedConfig)
+        Dim form = openMainWindow(savedConfig)
         answerModalForm(Of frmEditConfiguration)("btnAccept", Sub(config)
                                                                    Assert.Equal("MAR", member(config, "comboStartMonth").Text)
                                                                    member(config, "updownGameDuration").Value = 7
@@ -117,18 +114,70 @@ Public Class EditTests
         answerModalForm(Of frmEditConfiguration)("btnCancel")
         form.showConfigurationDialog()
         Assert.True(form.Enabled)
-        form.Close()
-        clsMain.f_formMain = Nothing
+        closeMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub TheObjectListShowsUnitsAndAddsAndDeletesTheLastRowOfItsLists()
+        Dim form = openMainWindow()
+        Dim list As ucGameObjectSummaryView = member(form, "uc_GameObjectSummaryView")
+        Dim grid As DataGridView = member(list, "DataGridView1")
+        Dim names = Function() grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Name").Value)).ToList()
+        Dim addRow = Sub(name As String)
+                         answerModalForm(Of Form)("OK", Sub(box) descendants(box).OfType(Of TextBox).Single().Text = name)
+                         invoke(list, "btnNew_Click", list, EventArgs.Empty)
+                     End Sub
+        Dim deleteRow = Sub(name As String)
+                            Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Name").Value) = name)
+                            grid.CurrentCell = row.Cells(0)
+                            invoke(list, "DataGridView1_CellClick", grid, New DataGridViewCellEventArgs(0, row.Index))
+                            answerModalForm(Of Form)("Yes")
+                            invoke(list, "btnDelete_Click", list, EventArgs.Empty)
+                        End Sub
+
+        member(list, "comboGameObject").SelectedItem = "Unit"
+        Assert.Equal({True, True, False, False}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("Is Logistics Node").Value)))
+
+        member(list, "comboGameObject").SelectedItem = "Supply Type"
+        addRow("OIL")
+        Assert.Contains("OIL", names())
+        Assert.Equal("OIL", member(form.currentEditControl, "lblName").Text)
+
+        member(list, "comboGameObject").SelectedItem = "Posture"
+        addRow("SCREEN")
+        deleteRow("SCREEN")
+        Assert.Equal({"SYSTEM GENERATED", "ATTACK", "DEFEND"}, names())
+        Assert.Equal("DEFEND", member(form.currentEditControl, "lblName").Text)
+
+        member(list, "comboGameObject").SelectedItem = "Consumption Class"
+        deleteRow("BRIGADE")
+        Assert.DoesNotContain("BRIGADE", names())
+        closeMainWindow()
+    End Sub
+
+    <Fact>
+    Public Sub EditControlsChangeOnlyWhatTheUserChoosesAndTheirWarningsShow()
+        Dim form = openMainWindow()
+        Dim dm = clsMain.dataManager
+        Dim line = dm.Pipelines("PORT_LINE")
+        invoke(form, "populateInfoPanel", CType(line, clsGameObject))
+        Application.DoEvents()
+        Assert.Equal("PORT_LN", line.FromLogNode.Name)
+        Assert.Equal("DEPOT_LN", line.ToUnit.Name)
+        Dim toUnit As ComboBox = member(form.currentEditControl, "comboToUnit")
+        toUnit.SelectedItem = dm.Units("BDE_1")
+        invoke(form.currentEditControl, "comboToUnit_SelectedIndexChanged", toUnit, EventArgs.Empty)
+        Assert.Equal("BDE_1", line.ToUnit.Name)
+
+        invoke(form, "populateInfoPanel", CType(dm.Nodes("PORT_NODE"), clsGameObject))
+        invoke(form.currentEditControl, "ButtonMove_Click", form.currentEditControl, EventArgs.Empty)
+        Assert.Equal("Click the new location on the map.", member(form, "StatusLabelWarning").Text)
+        closeMainWindow()
     End Sub
 
     <Fact>
     Public Sub EachKindOfObjectOpensItsEditControlWithItsValues()
-        goToTopFolder()
-        clsMain.createNewDataManager()
-        clsMain.f_formMain = New frmMain
-        Dim form = clsMain.f_formMain
-        form.Show()
-        invoke(form, "loadFileFromCSV", IO.Path.GetFullPath(CONFIG))
+        Dim form = openMainWindow()
         Dim dm = clsMain.dataManager
         Dim objects As New Dictionary(Of clsGameObject, String) From {
             {dm.Arcs("FRONT_ROAD"), "ucArcEditControl"}, {dm.Maps("Port"), "ucMapEditControl"},
@@ -146,12 +195,7 @@ Public Class EditTests
             Dim texts = descendants(editControl).Select(Function(c) c.Text).ToList()
             If Not TypeOf entry.Key Is clsScriptedSortie AndAlso Not TypeOf entry.Key Is clsWeather Then Assert.Contains(entry.Key.Name, texts)
         Next
-        form.Close()
-        clsMain.f_formMain = Nothing
+        closeMainWindow()
     End Sub
-
-    Private Shared Function descendants(ByVal parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(descendants(c)))
-    End Function
 
 End Class

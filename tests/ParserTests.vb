@@ -43,6 +43,17 @@ Public Class ParserTests
     End Sub
 
     <Fact>
+    Public Sub ARangeBeyondADaysTravelIsClampedAndTheAssetTypeKept()
+        Dim dm = openGame()
+        dm.TransAssetTypesFilename = writeFile("Name,Description,ConfigurationName,Category,Availability,Fuel Type,Fuel Efficiency,Average Speed,Max Range", "BARGE,River barge,STANDARD,VESSEL,24,FUEL,1,12,300")
+        Dim errors As String = ""
+        Parsers.clsTransAssetTypeParser.parseTransAssetTypeCSVFile(dm, errors)
+        Assert.Contains("BARGE: Maximum range at average speed implies greater than 24 hour operations.", errors)
+        Assert.Contains("Range set to 288km", errors)
+        Assert.Equal(288.0, dm.TransAssetTypes("BARGE").Configurations.Single(Function(c) c.Name = "STANDARD").MaxRange)
+    End Sub
+
+    <Fact>
     Public Sub ArcScriptOpenAndTrafficFieldsLandInTheScript()
         Dim dm = openGame()
         dm.ArcScriptsFilename = writeFile("Arc Name,Day,Field,Value", "PORT_ROAD,1,IS OPEN,FALSE", "PORT_ROAD,2,TRAFFIC CAPACITY,1234", "PORT_ROAD,3,IS OPEN,maybe")

@@ -17,6 +17,24 @@ Public Module SampleGame
     End Sub
 
     ''' <summary>
+    ''' Opens the main window as clsMain.Main does and the game through its loadFileFromCSV, as
+    ''' File > Open does. The caller closes it with closeMainWindow.
+    ''' </summary>
+    Public Function openMainWindow(Optional ByVal configFile As String = CONFIG) As frmMain
+        goToTopFolder()
+        clsMain.createNewDataManager()
+        clsMain.f_formMain = New frmMain
+        clsMain.f_formMain.Show()
+        invoke(clsMain.f_formMain, "loadFileFromCSV", IO.Path.GetFullPath(configFile))
+        Return clsMain.f_formMain
+    End Function
+
+    Public Sub closeMainWindow()
+        clsMain.f_formMain.Close()
+        clsMain.f_formMain = Nothing
+    End Sub
+
+    ''' <summary>
     ''' parseConfigFile shows its error window modally when a file has problems; answer is
     ''' btnAccept or btnCancel for a test that expects the window, and errorText gets its text.
     ''' </summary>
@@ -59,8 +77,8 @@ Public Module SampleGame
 
     ''' <summary>
     ''' For a step that shows a form of type T modally on this thread: once it is shown, prepare
-    ''' may change its boxes, then the named button is clicked, or with no name the form is closed
-    ''' as by its close box.
+    ''' may change its boxes, then the button of that name or text is clicked, or with no name the
+    ''' form is closed as by its close box.
     ''' </summary>
     Public Sub answerModalForm(Of T As Form)(ByVal buttonName As String, Optional ByVal prepare As Action(Of T) = Nothing)
         Dim clicker As New Timer With {.Interval = 100}
@@ -69,7 +87,7 @@ Public Module SampleGame
                                      If shown Is Nothing Then Return
                                      clicker.Stop()
                                      If prepare IsNot Nothing Then prepare(shown)
-                                     If buttonName Is Nothing Then shown.Close() Else CType(member(shown, buttonName), Button).PerformClick()
+                                     If buttonName Is Nothing Then shown.Close() Else descendants(shown).OfType(Of Button).First(Function(b) b.Name = buttonName OrElse b.Text = buttonName).PerformClick()
                                  End Sub
         clicker.Start()
     End Sub
@@ -111,6 +129,10 @@ Public Module FormAccess
 
     Public Function invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
         Return target.GetType().InvokeMember(name, ANY_MEMBER Or Reflection.BindingFlags.InvokeMethod, Nothing, target, args)
+    End Function
+
+    Public Function descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(descendants(c)))
     End Function
 
     Public Function settings() As Configuration.ApplicationSettingsBase

@@ -220,7 +220,10 @@ Proceed:
         Try
             curTransConfig = New clsTransportationConfiguration(opmodeName, String.Empty, transFuel, initFuelEff, initSpeed, Nothing, initMaxRange)
         Catch ex As ArgumentOutOfRangeException
-            If ex.ParamName = "MaxRange" Then errorMsgs &= "Transportation asset type " & transportName & ": " & ex.Message & "  Range set to " & curTransConfig.MaxRange & "km"
+            ' The constructor threw before it returned, so the configuration is made again with
+            ' the range clamped to a day's travel, the range that the message names.
+            curTransConfig = New clsTransportationConfiguration(opmodeName, String.Empty, transFuel, initFuelEff, initSpeed, Nothing, initSpeed * 24)
+            If ex.ParamName = "MaxRange" Then errorMsgs &= "Transportation asset type " & transportName & ": " & ex.Message & "  Range set to " & curTransConfig.MaxRange & "km" & vbNewLine & vbNewLine
         End Try
         ' Pairs start at column 9. Columns 9 and 10 form the first pair and 11 and 12 the second.
         ' A trailing column with no partner is ignored.
