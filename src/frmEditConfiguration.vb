@@ -24,6 +24,7 @@ Public Class frmEditConfiguration
             AddHandler .Format, Sub(s, e) e.Value = CDec(Functions.clsCalendarFunctions.getDayFromIndex(e.Value))
             AddHandler .Parse, Sub(s, e) e.Value = Functions.clsCalendarFunctions.dateStringToIndex(comboStartMonth.Text, e.Value)
         End With
+        frmMain.commitComboChoices(Me)
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
@@ -39,11 +40,6 @@ Public Class frmEditConfiguration
         comboAdjMethod.DataSource = [Enum].GetValues(GetType(clsEnumerations.eTransportDeliveryModel))
         comboMeasurementSystem.DataSource = [Enum].GetValues(GetType(clsEnumerations.eMeasurementSystem))
         comboStartMonth.DataSource = {"JAN", "FEB", "MAR", "APR", "MAY", "JUN", "JUL", "AUG", "SEP", "OCT", "NOV", "DEC"}
-    End Sub
-
-    ' Mono's bindings of SelectedItem wait for no change event, so the chosen item is written here.
-    Private Sub combo_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles comboAdjMethod.SelectionChangeCommitted, comboMeasurementSystem.SelectionChangeCommitted
-        CType(sender, ComboBox).DataBindings("SelectedItem").WriteValue()
     End Sub
 
     'Hide instead of close...////////////////////////////////////////////////

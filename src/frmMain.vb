@@ -471,6 +471,20 @@ Public Class frmMain
         uc_currentEditControl.Visible = True
         uc_currentEditControl.Dock = DockStyle.Fill
         tabPageEdit.Controls.Add(uc_currentEditControl)
+        commitComboChoices(uc)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's bindings of a combo's SelectedItem wait for no change event, so the user's choice
+    ''' in each bound combo below parent is written to the data when it is committed.
+    ''' </summary>
+    Friend Shared Sub commitComboChoices(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is ComboBox AndAlso c.DataBindings("SelectedItem") IsNot Nothing Then
+                AddHandler CType(c, ComboBox).SelectionChangeCommitted, Sub(combo, e) CType(combo, ComboBox).DataBindings("SelectedItem").WriteValue()
+            End If
+            commitComboChoices(c)
+        Next
     End Sub
 
     ''' <summary>

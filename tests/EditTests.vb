@@ -100,7 +100,7 @@ Public Class EditTests
                                                                    member(config, "comboStartMonth").SelectedItem = "JUN"
                                                                    member(config, "updownStartDate").Value = 15
                                                                    member(config, "comboMeasurementSystem").SelectedItem = Enumerations.clsEnumerations.eMeasurementSystem.CUSTOMARY
-                                                                   invoke(config, "combo_SelectionChangeCommitted", member(config, "comboMeasurementSystem"), EventArgs.Empty)
+                                                                   invoke(member(config, "comboMeasurementSystem"), "OnSelectionChangeCommitted", EventArgs.Empty)
                                                                End Sub)
         form.showConfigurationDialog()
         Assert.True(form.Enabled)
@@ -168,6 +168,12 @@ Public Class EditTests
         toUnit.SelectedItem = dm.Units("BDE_1")
         invoke(form.currentEditControl, "comboToUnit_SelectedIndexChanged", toUnit, EventArgs.Empty)
         Assert.Equal("BDE_1", line.ToUnit.Name)
+
+        invoke(form, "populateInfoPanel", CType(dm.Units("BDE_1"), clsGameObject))
+        Dim consumption As ComboBox = member(form.currentEditControl, "comboConsumptionClass")
+        consumption.SelectedItem = dm.ConsumptionClasses("DEPOT")
+        invoke(consumption, "OnSelectionChangeCommitted", EventArgs.Empty)
+        Assert.Equal("DEPOT", dm.Units("BDE_1").ConsumptionClass.Name)
 
         invoke(form, "populateInfoPanel", CType(dm.Nodes("PORT_NODE"), clsGameObject))
         invoke(form.currentEditControl, "ButtonMove_Click", form.currentEditControl, EventArgs.Empty)

@@ -30,6 +30,9 @@ Public Module SampleGame
     End Function
 
     Public Sub closeMainWindow()
+        ' Closing validates the open edit control, whose writes would reach the map controls of
+        ' earlier tests' windows too; the real program has one.
+        If clsMain.f_formMain.currentEditControl IsNot Nothing Then clsMain.f_formMain.cleanUpEditControl(clsMain.f_formMain.currentEditControl)
         clsMain.f_formMain.Close()
         clsMain.f_formMain = Nothing
     End Sub
