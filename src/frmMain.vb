@@ -1016,6 +1016,11 @@ Public Class frmMain
         End If
     End Sub
 
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        Me.MapControl.MapMode = Enumerations.clsEnumerations.eMapMode.SELECTION
+        Me.tsbMeasure.Checked = False
+    End Sub
+
     Private Sub tsbZoomIn_Click(sender As Object, e As EventArgs) Handles tsbZoomIn.Click
         Me.MapControl.zoomInCenter()
     End Sub

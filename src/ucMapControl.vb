@@ -799,7 +799,10 @@ Public Class ucMapControl
                     clsMain.mainForm.populateInfoPanel(gobList(0))
                 Else
                     'build the context menu and show it
-                    buildCmuGobSelect(gobList, New Point(e.X, e.Y))
+                    buildCmuGobSelect(gobList)
+                    b_cmuGobSelectFilled = True
+                    cmuGobSelect.Show(panelMap, New Point(e.X, e.Y))
+                    b_cmuGobSelectFilled = False
                 End If
 
             Case Enumerations.clsEnumerations.eMapMode.ADD_ARC_POINTS
@@ -898,7 +901,11 @@ Public Class ucMapControl
 
 #Region " cmuGobSelect "
 
-    Private Sub buildCmuGobSelect(ByRef gobList As List(Of clsGameObject), ByVal clickLocation As Point)
+    ''' <summary>
+    ''' Fills the menu only: Opening calls this as the menu opens, and a Show here would raise
+    ''' Opening again.
+    ''' </summary>
+    Private Sub buildCmuGobSelect(ByRef gobList As List(Of clsGameObject))
 
         'delete everything that is on the contect menu
         cmuGobSelect.Items.Clear()
@@ -912,7 +919,6 @@ Public Class ucMapControl
             cmu.Tag = gob                   'set the tag of the cmu to the game object
             AddHandler cmu.Click, AddressOf cmuGobSelect_click
         Next
-        cmuGobSelect.Show(panelMap, clickLocation)
 
     End Sub
 
@@ -926,7 +932,11 @@ Public Class ucMapControl
 
     End Sub
 
+    ' Set while a left click shows the menu that it has filled, so that Opening keeps its items.
+    Private b_cmuGobSelectFilled As Boolean
+
     Private Sub cmuGobSelect_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmuGobSelect.Opening
+        If b_cmuGobSelectFilled Then Exit Sub
 
         Dim mainForm As frmMain = DirectCast(Me.ParentForm, frmMain)
 
@@ -987,7 +997,7 @@ Public Class ucMapControl
             e.Cancel = True
             Exit Sub
         Else
-            buildCmuGobSelect(gobList, pClickPoint)
+            buildCmuGobSelect(gobList)
         End If
 
     End Sub
@@ -1619,6 +1629,7 @@ Public Class ucMapControl
 
     Private Sub unitAdded(newUnit As clsUnit, e As EventArgs)
         AddHandler newUnit.locationHasChanged, AddressOf unitLocationChanged
+        newUnit.Icon.ContextMenuStrip = cmuGobSelect
     End Sub
 
     Private Sub nodeLocationChanged(node As clsNode, e As EventArgs)
