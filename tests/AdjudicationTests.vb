@@ -75,6 +75,38 @@ Public Class AdjudicationTests
         Assert.Equal(1000.0, onHand.FilledAmount)
     End Sub
 
+    ''' <summary>
+    ''' A unit that asks for each supply type in two requests of half its demand, as a unit does
+    ''' that has a consumption request and an increment request of one type.
+    ''' </summary>
+    Private Class TwoRequestUnit
+        Inherits clsUnit
+
+        Public Sub New(ByVal model As clsUnit)
+            MyBase.New(1)
+            Name = model.Name & "_TWIN"
+            UnitScript = model.UnitScript
+            OriginiationLevels = model.OriginiationLevels
+        End Sub
+
+        Public Overrides Function getSupplyRequests() As List(Of Adjudicators.clsSupplyRequest)
+            Return MyBase.getSupplyRequests().SelectMany(Function(r) {r, r}.Select(Function(half) New Adjudicators.clsSupplyRequest(Me, half.SupplyType, half.OriginalDemand / 2, half.OriginationLevel, half.OriginalDemand))).ToList()
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub AScriptedSortieIsSharedOutOverTheRequestsOfItsUnit()
+        Dim dm = openGame()
+        Dim twin As New TwoRequestUnit(dm.Units("BDE_2"))
+        dm.Units.Add(twin)
+        ' DEPOT_LN has food on hand when day 1's sorties run.
+        dm.Units("DEPOT_LN").UnitScript.setSupplyIncrement(1, dm.SupplyTypes("FOOD"), 2000)
+        dm.addScriptedSortie(New clsScriptedSortie(dm.LogNodes("DEPOT_LN"), twin, dm.TransAssetTypes("TRUCK"), dm.SupplyTypes("FOOD")) With {.Day = 1, .SupplyQty = 100})
+        dm.performSupplyAdjudication(1)
+        Dim sortied = dm.ResultDataSet.TransportDeliveries.Where(Function(t) t.Scripted AndAlso t.SupplyRequestsRowParent.OriginatingUnit = twin.Name)
+        Assert.Equal(100.0, sortied.Sum(Function(t) t.DeliveredAmount))
+    End Sub
+
     <Fact>
     Public Sub SteppingBackKeepsTheEarlierDaysAndTheOutputFilesHoldThem()
         Dim dm = openGame()

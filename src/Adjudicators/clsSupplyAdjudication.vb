@@ -388,8 +388,9 @@ Public Class clsSupplyAdjudication
                 Try
                     shortestPathsList = computeShortestPaths(oln, req.Customer)
                     ' Each request is offered only what is left of the sortie after earlier
-                    ' requests, so the sortie quantity is shared out in list order.
-                    suppTypeAmount -= oln.serviceScriptedSupplyRequest(Me, req, sortie, shortestPathsList, suppTypeAmount)
+                    ' requests, so the sortie quantity is shared out in list order. The call
+                    ' returns what it could not deliver, which is what is left.
+                    suppTypeAmount = oln.serviceScriptedSupplyRequest(Me, req, sortie, shortestPathsList, suppTypeAmount)
                 Catch ex As Exception
                     c_errorMessage.AppendLine("There was an error in log node " & sortie.OriginLogNode.Name & " when processing a scripted sortie:" & sortie.ToString())
                     c_errorMessage.AppendLine("    Error:" & ex.GetType().ToString() & ": " & ex.Message)

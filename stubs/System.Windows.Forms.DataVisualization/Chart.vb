@@ -1,6 +1,7 @@
 ' Stand-in for System.Windows.Forms.DataVisualization.Charting, written for LAWST's status panels:
 ' Mono's copy of the chart throws NotImplementedException. It holds only the members that the
-' panels call, and paints each series plainly (lines, or columns for the column types).
+' panels call, and paints each series plainly (lines, or columns for the column types), a series
+' on the secondary y axis on a scale of its own.
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum SeriesChartType
@@ -75,6 +76,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Next
         End Sub
 
+        ''' <summary>
+        ''' The lowest and highest y of the series on one axis: the axis's own bounds where set,
+        ''' else from their points, with 0 in range.
+        ''' </summary>
+        Private Function yRange(axis As Axis, axisType As AxisType) As Double()
+            Dim ys = Series.Where(Function(s) s.YAxisType = axisType).SelectMany(Function(s) s.Points).Select(Function(p) p.YValues(0)).DefaultIfEmpty(0).ToList
+            Dim yMin As Double = If(Double.IsNaN(axis.Minimum), Math.Min(0, ys.Min), axis.Minimum)
+            Dim yMax As Double = If(Double.IsNaN(axis.Maximum), ys.Max, axis.Maximum)
+            If yMax <= yMin Then yMax = yMin + 1
+            Return {yMin, yMax}
+        End Function
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Dim g As Graphics = e.Graphics
@@ -83,7 +96,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 g.DrawString(t.Text, Font, Brushes.Black, 4, top)
                 top += Font.Height
             Next
-            Dim plot As New Rectangle(30, top + 4, Width - 40, Height - top - 30)
+            Dim plot As New Rectangle(30, top + 4, Width - 80, Height - top - 30)
             If plot.Width <= 0 OrElse plot.Height <= 0 Then Return
             g.DrawRectangle(Pens.Black, plot)
             Dim area As ChartArea = If(ChartAreas.Count > 0, ChartAreas(0), New ChartArea)
@@ -92,26 +105,33 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If points.Count = 0 Then Return
             Dim xMin As Double = If(Double.IsNaN(area.AxisX.Minimum), points.Min(Function(p) p.XValue), area.AxisX.Minimum)
             Dim xMax As Double = If(Double.IsNaN(area.AxisX.Maximum), points.Max(Function(p) p.XValue), area.AxisX.Maximum)
-            Dim yMin As Double = If(Double.IsNaN(area.AxisY.Minimum), Math.Min(0, points.Min(Function(p) p.YValues(0))), area.AxisY.Minimum)
-            Dim yMax As Double = If(Double.IsNaN(area.AxisY.Maximum), points.Max(Function(p) p.YValues(0)), area.AxisY.Maximum)
-            If xMax <= xMin Then xMax = xMin + 1
-            If yMax <= yMin Then yMax = yMin + 1
-            g.DrawString(yMax.ToString("G3"), Font, Brushes.Black, 0, plot.Top)
-            g.DrawString(yMin.ToString("G3"), Font, Brushes.Black, 0, plot.Bottom - Font.Height)
-            Dim columnWidth As Single = CSng(Math.Max(2, plot.Width / (xMax - xMin + 1) / Math.Max(1, Series.Count)))
+            If xMax < xMin Then xMax = xMin
+            ' Each x value has a slot of its own, and points and columns stand in its middle, so
+            ' columns stay inside the plot area.
+            Dim slotWidth As Double = plot.Width / (xMax - xMin + 1)
+            ' Series on the secondary axis are scaled on it, with its range written at the right.
+            Dim yRanges As New Dictionary(Of AxisType, Double()) From {{AxisType.Primary, yRange(area.AxisY, AxisType.Primary)}, {AxisType.Secondary, yRange(area.AxisY2, AxisType.Secondary)}}
+            g.DrawString(yRanges(AxisType.Primary)(1).ToString("G3"), Font, Brushes.Black, 0, plot.Top)
+            g.DrawString(yRanges(AxisType.Primary)(0).ToString("G3"), Font, Brushes.Black, 0, plot.Bottom - Font.Height)
+            If Series.Any(Function(s) s.YAxisType = AxisType.Secondary) Then
+                g.DrawString(yRanges(AxisType.Secondary)(1).ToString("G3"), Font, Brushes.Black, plot.Right, plot.Top)
+                g.DrawString(yRanges(AxisType.Secondary)(0).ToString("G3"), Font, Brushes.Black, plot.Right, plot.Bottom - Font.Height)
+            End If
+            Dim columnWidth As Single = CSng(Math.Max(1, slotWidth * 0.8 / Math.Max(1, Series.Count)))
             For i As Integer = 0 To Series.Count - 1
                 Dim s As Series = Series(i)
+                Dim yMin As Double = yRanges(s.YAxisType)(0), yMax As Double = yRanges(s.YAxisType)(1)
                 Dim color As Color = If(s.Color.IsEmpty, Palette(i Mod Palette.Length), s.Color)
                 Dim pixels As New List(Of PointF)
                 For Each p As DataPoint In s.Points
-                    Dim x As Single = CSng(plot.Left + (p.XValue - xMin) / (xMax - xMin) * plot.Width)
+                    Dim x As Single = CSng(plot.Left + (p.XValue - xMin + 0.5) * slotWidth)
                     Dim y As Single = CSng(plot.Bottom - (Math.Max(yMin, Math.Min(yMax, p.YValues(0))) - yMin) / (yMax - yMin) * plot.Height)
                     pixels.Add(New PointF(x, y))
                 Next
                 Using pen As New Pen(color, 2), brush As New SolidBrush(color)
                     If s.ChartType = SeriesChartType.Column OrElse s.ChartType = SeriesChartType.StackedColumn Then
                         For Each px As PointF In pixels
-                            g.FillRectangle(brush, px.X - columnWidth / 2 + i * columnWidth / Series.Count, px.Y, columnWidth / Series.Count, plot.Bottom - px.Y)
+                            g.FillRectangle(brush, CSng(px.X - slotWidth * 0.4 + i * columnWidth), px.Y, columnWidth, plot.Bottom - px.Y)
                         Next
                     ElseIf pixels.Count > 1 Then
                         g.DrawLines(pen, pixels.ToArray)
