@@ -41,6 +41,12 @@ Partial Public Class frmResultViewer
         Me.BindingSourceFKTransport.DataMember = "SupplyRequests_TransportDeliveries"
         Me.BindingSourceFKPipeline.DataMember = "FK_SupplyRequests_PipelineDeliveries"
         Me.BindingSourceFKScriptedIncrement.DataMember = "FK_SupplyRequests_ScriptedIncrementDeliveries"
+        ' Chained to the deliveries by its relation this source crashes Mono's CurrencyManager, so
+        ' it shows the DeliveryArcs table filtered to the selected delivery instead.
+        Me.FKTransportDeliveriesDeliveryArcsBindingSource.DataSource = clsMain.dataManager.ResultDataSet.DeliveryArcs
+        AddHandler BindingSourceFKTransport.CurrentChanged, AddressOf BindingSourceFKTransport_CurrentChanged
+        AddHandler BindingSourceRequest.PositionChanged, AddressOf BindingSourceFKTransport_CurrentChanged
+        BindingSourceFKTransport_CurrentChanged(Nothing, Nothing)
 
 
     End Sub
@@ -62,6 +68,11 @@ Partial Public Class frmResultViewer
                 BindingSourceFKScriptedIncrement.Count.ToString & ")"
         TabPageTrans.Text = "Transport Deliveries (" & _
                 BindingSourceFKTransport.Count.ToString & ")"
+    End Sub
+
+    Private Sub BindingSourceFKTransport_CurrentChanged(sender As Object, e As EventArgs)
+        Dim delivery As DataRowView = TryCast(BindingSourceFKTransport.Current, DataRowView)
+        FKTransportDeliveriesDeliveryArcsBindingSource.Filter = "TransportDeliveryID = " & If(delivery Is Nothing, "NULL", delivery("TransportDeliveryID").ToString)
     End Sub
 
     Private Sub frmResultViewer_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged

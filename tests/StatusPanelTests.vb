@@ -50,9 +50,20 @@ Public Class StatusPanelTests
             Assert.Equal("Pipeline Deliveries (1)", member(viewer, "TabPagePiped").Text)
             Assert.Equal("Transport Deliveries (1)", member(viewer, "TabPageTrans").Text)
             Assert.Equal("Increments (0)", member(viewer, "TabPageIncrement").Text)
+            ' The arcs list shows the arcs of the transport delivery chosen.
+            Dim arcGrid As DataGridView = member(viewer, "DataGridView11")
+            Dim arcsShown = Function() arcGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView).Row).ToList()
+            Assert.Equal({"PORT_ROAD", "HILL_TRACK"}, arcsShown().Select(Function(a) a("ArcID")))
             requests.Position = requests.Find("ID", request(dm, 0, "BDE_1", "FOOD").ID)
             Assert.Equal("Increments (1)", member(viewer, "TabPageIncrement").Text)
             Assert.Equal(600.0, CType(member(viewer, "BindingSourceFKScriptedIncrement"), BindingSource).Current("DeliveredAmount"))
+            Assert.Empty(arcsShown())
+            ' BDE_1's ammunition came in two truck deliveries on day 1.
+            requests.Position = requests.Find("ID", request(dm, 1, "BDE_1", "AMMO").ID)
+            Dim deliveries As BindingSource = member(viewer, "BindingSourceFKTransport")
+            deliveries.Position = 1
+            Assert.All(arcsShown(), Sub(a) Assert.Equal(deliveries.Current("TransportDeliveryID"), a("TransportDeliveryID")))
+            Assert.NotEmpty(arcsShown())
         End Using
         clsMain.f_formMain = Nothing
     End Sub
