@@ -504,7 +504,6 @@ Public Class frmMain
         If unit.IsLogNode Then
 
             Dim uc_logNode As ucLogNodeEditControl = New ucLogNodeEditControl
-
             AddHandler uc_logNode.UserWarning, AddressOf showChildControlMessages
             uc_logNode.setDataSources()
 
@@ -1139,11 +1138,6 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The removal handlers compare the removed object's name with the name shown in the current
-    ''' edit control. On a match, they redisplay whatever the control's binding source now has as
-    ''' Current.
-    ''' </summary>
-    ''' <summary>
     ''' The collections tell no binding source of a removal, so a source whose position was on a
     ''' removed last item throws on Current. This is what Current is once that position is brought
     ''' back within the list.
@@ -1153,6 +1147,11 @@ Public Class frmMain
         Return bs(Math.Min(bs.Position, bs.Count - 1))
     End Function
 
+    ''' <summary>
+    ''' The removal handlers compare the removed object's name with the name shown in the current
+    ''' edit control. On a match, they redisplay whatever the control's binding source now has as
+    ''' Current.
+    ''' </summary>
     Public Sub removeArc(arc As clsArc, e As System.EventArgs)
 
         If TypeOf uc_currentEditControl Is ucArcEditControl Then

@@ -76,13 +76,13 @@ Public Class EditTests
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lawst-" & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(folder)
         clsMain.dataManager.createNewGame("Configured", folder)
-        answerErrorWindow(Sub()
-                              Dim config As New frmEditConfiguration
-                              config.setDataSources(clsMain.dataManager)
-                              config.Show()
-                              member(config, "updownGameDuration").Value = 3
-                              invoke(config, "btnAccept_Click", config, EventArgs.Empty)
-                          End Sub, "btnAccept")
+        Using config As New frmEditConfiguration
+            config.setDataSources(clsMain.dataManager)
+            config.Show()
+            member(config, "updownGameDuration").Value = 3
+            answerModalForm(Of frmErrorMessages)("btnAccept")
+            invoke(config, "btnAccept_Click", config, EventArgs.Empty)
+        End Using
         Assert.True(IO.File.Exists(folder & "/Configured"))
         Assert.True(IO.File.Exists(folder & "/unitScripts.csv"))
         Assert.Equal("Configured", clsMain.dataManager.GameName)

@@ -14,6 +14,9 @@ Public Module SampleGame
             folder = folder.Parent
         Loop
         Environment.CurrentDirectory = folder.FullName
+        ' The program has one main window; the windows and map controls of earlier tests would
+        ' still follow each new data manager, on whatever thread a test makes it.
+        GetType(clsMain).GetField("e_dataManagerCreatedEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
     ''' <summary>
