@@ -108,6 +108,21 @@ Public Class AdjudicationTests
     End Sub
 
     <Fact>
+    Public Sub AScriptedSortieFromANodeThatDoesNotSupplyTheUnitDrawsOnItsOrigin()
+        Dim dm = openGame()
+        ' BDE_1's supplier DEPOT_LN holds no ammunition on day 0; PORT_LN holds 30000.
+        dm.addScriptedSortie(New clsScriptedSortie(dm.LogNodes("PORT_LN"), dm.Units("BDE_1"), dm.TransAssetTypes("TRUCK"), dm.SupplyTypes("AMMO")) With {.Day = 0, .SupplyQty = 500})
+        dm.performSupplyAdjudication(0)
+        Dim sortied = dm.ResultDataSet.TransportDeliveries.Single(Function(t) t.Scripted AndAlso t.SupplyingLogNode = "PORT_LN")
+        Assert.Equal("BDE_1", sortied.SupplyRequestsRowParent.OriginatingUnit)
+        Assert.Equal(500.0, sortied.DeliveredAmount)
+        ' PORT_LN's 30000 fall by all that it sent on day 0, the sortie included.
+        Dim sent = dm.ResultDataSet.TransportDeliveries.Where(Function(t) t.Day = 0 AndAlso t.SupplyingLogNode = "PORT_LN" AndAlso t.SupplyRequestsRowParent.SupplyType = "AMMO").Sum(Function(t) t.DeliveredAmount)
+        Dim port = dm.ResultDataSet.LognodeSupplyHistory.Single(Function(n) n.Day = 0 AndAlso n.UnitName = "PORT_LN" AndAlso n.SupplyType = "AMMO")
+        Assert.Equal(30000.0 - sent, port.OnHandAmount)
+    End Sub
+
+    <Fact>
     Public Sub SteppingBackKeepsTheEarlierDaysAndTheOutputFilesHoldThem()
         Dim dm = openGame()
         dm.performSupplyAdjudication(2)

@@ -170,7 +170,8 @@ Public Class clsDeliveryByTransport
         ElseIf fillingSupplyRequest Is Nothing Then
             'got no place to go...
         Else
-            Dim supplyingLogNode As clsLogNode = fillingSupplyRequest.SupplyingLogNode
+            ' The delivery's own supplier: a scripted sortie's origin need not supply the customer.
+            Dim supplyingLogNode As clsLogNode = SupplyingUnit
             Dim supplyType As clsSupplyType = fillingSupplyRequest.SupplyType
             Dim fuelType As clsSupplyType = TransportationConfiguration.FuelType
 
