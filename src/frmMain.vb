@@ -472,6 +472,7 @@ Public Class frmMain
         uc_currentEditControl.Dock = DockStyle.Fill
         tabPageEdit.Controls.Add(uc_currentEditControl)
         commitComboChoices(uc)
+        handOnBindingComplete(uc)
     End Sub
 
     ''' <summary>
@@ -484,6 +485,23 @@ Public Class frmMain
                 AddHandler CType(c, ComboBox).SelectionChangeCommitted, Sub(combo, e) CType(combo, ComboBox).DataBindings("SelectedItem").WriteValue()
             End If
             commitComboChoices(c)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Mono's Binding constructors drop formattingEnabled, without which a refused value raises
+    ''' no BindingComplete, and its BindingSource passes none on. Each binding below parent gets
+    ''' the True that this project's bindings ask for and raises BindingComplete on its
+    ''' BindingSource, whose handler marks a refused value as on .NET.
+    ''' </summary>
+    Friend Shared Sub handOnBindingComplete(ByVal parent As Control)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        For Each c As Control In parent.Controls
+            For Each b As Binding In c.DataBindings
+                b.FormattingEnabled = True
+                If TypeOf b.DataSource Is BindingSource Then AddHandler b.BindingComplete, Sub(s, e) GetType(BindingSource).GetMethod("OnBindingComplete", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CType(s, Binding).DataSource, {e})
+            Next
+            handOnBindingComplete(c)
         Next
     End Sub
 
@@ -1036,6 +1054,8 @@ Public Class frmMain
     ''' Each new message resets the elapsed time, so a later message gets its own full 5 seconds.
     ''' </summary>
     Private Sub showStatus(ByVal messageString As String)
+        ' Mono keeps the strip one line high and centres a message of two lines out of sight.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then messageString = messageString.Replace(Environment.NewLine, " ")
         Me.StatusLabelWarning.Text = messageString
         Me.StatusStripWarning.Visible = True
 

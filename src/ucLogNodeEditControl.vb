@@ -224,6 +224,11 @@ Public Class ucLogNodeEditControl
         End If
     End Sub
 
+    ' The unit fields' warnings are this control's too.
+    Private Sub uc_UnitEditControl_UserWarning(sender As Object, args As clsUserMessageEventArgs) Handles uc_UnitEditControl.UserWarning
+        RaiseEvent UserWarning(Me, args)
+    End Sub
+
     ''' <summary>
     ''' Updates the supply types upon edit.
     ''' </summary>

@@ -174,6 +174,17 @@ Public Class EditTests
         consumption.SelectedItem = dm.ConsumptionClasses("DEPOT")
         invoke(consumption, "OnSelectionChangeCommitted", EventArgs.Empty)
         Assert.Equal("DEPOT", dm.Units("BDE_1").ConsumptionClass.Name)
+        Dim strength As TextBox = member(form.currentEditControl, "txtStrength")
+        strength.Text = "1.5"
+        invoke(strength, "OnValidating", New System.ComponentModel.CancelEventArgs)
+        Assert.Equal(Color.Orange, strength.BackColor)
+        Assert.Equal("Strength must be between 0 and 1. Parameter name: Strength", member(form, "StatusLabelWarning").Text)
+        ' A log node's unit fields warn through the log node's control.
+        invoke(form, "populateInfoPanel", CType(dm.Units("DEPOT_LN"), clsGameObject))
+        Dim latitude As TextBox = descendants(form.currentEditControl).First(Function(c) c.Name = "txtLatitude")
+        latitude.Text = "abc"
+        invoke(latitude, "OnValidating", New System.ComponentModel.CancelEventArgs)
+        Assert.Equal("abc is not a valid value for Double. Parameter name: value", member(form, "StatusLabelWarning").Text)
 
         invoke(form, "populateInfoPanel", CType(dm.Nodes("PORT_NODE"), clsGameObject))
         invoke(form.currentEditControl, "ButtonMove_Click", form.currentEditControl, EventArgs.Empty)
