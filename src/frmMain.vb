@@ -400,7 +400,8 @@ Public Class frmMain
 
                 Dim u As clsUnit = thisButton.Tag
                 If u IsNot Nothing Then
-                    populateInfoPanel(u)
+                    ' Through the dispatcher, which first clears the open edit control away.
+                    populateInfoPanel(DirectCast(u, clsGameObject))
                 End If
             End If
         Catch ex As Exception

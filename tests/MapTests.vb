@@ -31,6 +31,9 @@ Public Class MapTests
         menu.Show(icon, Point.Empty)
         Assert.Contains("BDE_1", itemNames(menu))
         menu.Close()
+        ' A click on a unit's icon opens the unit in place of what was open.
+        dm.Units("BDE_2").Icon.PerformClick()
+        Assert.Equal({"BDE_2"}, CType(member(form, "tabPageEdit"), TabPage).Controls.Cast(Of Control).Select(Function(c) member(c, "lblName").Text))
 
         ' Select ends measuring.
         invoke(form, "tsbMeasure_Click", form, EventArgs.Empty)
