@@ -500,6 +500,8 @@ Public Class frmMain
         For Each c As Control In parent.Controls
             For Each b As Binding In c.DataBindings
                 b.FormattingEnabled = True
+                ' Mono's up/down arrows do not focus the box, so it would never validate and write.
+                If TypeOf c Is NumericUpDown Then b.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
                 If TypeOf b.DataSource Is BindingSource Then AddHandler b.BindingComplete, Sub(s, e) GetType(BindingSource).GetMethod("OnBindingComplete", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CType(s, Binding).DataSource, {e})
             Next
             handOnBindingComplete(c)

@@ -186,6 +186,10 @@ Public Class EditTests
         invoke(latitude, "OnValidating", New System.ComponentModel.CancelEventArgs)
         Assert.Equal("abc is not a valid value for Double. Parameter name: value", member(form, "StatusLabelWarning").Text)
 
+        invoke(form, "populateInfoPanel", CType(dm.ScriptedSorties(2), clsGameObject))
+        member(form.currentEditControl, "nudDay").UpButton()
+        Assert.Equal(2, dm.ScriptedSorties(2).Day)
+
         invoke(form, "populateInfoPanel", CType(dm.Nodes("PORT_NODE"), clsGameObject))
         invoke(form.currentEditControl, "ButtonMove_Click", form.currentEditControl, EventArgs.Empty)
         Assert.Equal("Click the new location on the map.", member(form, "StatusLabelWarning").Text)
