@@ -605,7 +605,8 @@ Public Class clsDataManager
             Me.Postures.Remove(gameObject)
         End If
         If TypeOf gameObject Is clsScriptedSortie Then
-            Me.ScriptedSorties.Remove(gameObject)
+            ' Through removeScriptedSortie, which tells the edit controls as the collections do.
+            Me.removeScriptedSortie(gameObject)
         End If
         If TypeOf gameObject Is clsSupplyType Then
             Me.SupplyTypes.Remove(gameObject)

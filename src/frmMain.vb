@@ -19,6 +19,10 @@ Public Class frmMain
     Private WithEvents uc_GameObjectSummaryView As ucGameObjectSummaryView
 
     Private WithEvents uc_currentEditControl As UserControl
+    ''' <summary>
+    ''' The game object that populateInfoPanel last opened in the current edit control.
+    ''' </summary>
+    Private gob_editedObject As clsGameObject
     Private WithEvents frm_resultViewer As frmResultViewer
 
     Private c_SavedPanelSize As Drawing.Size
@@ -125,6 +129,18 @@ Public Class frmMain
         '(we can't do chained handlers  on the class itself on a cast base class 
         'in VB - c# has this feature)
 
+        ' Registered before the edit controls' own removal handlers, so these run first.
+        AddHandler clsMain.dataManager.Arcs.arcRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.ConsumptionClasses.consumptionClassRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.Maps.mapRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.Nodes.nodeRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.Pipelines.pipelineRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.Postures.postureRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.SupplyPrioritizationClasses.prioritizationClassRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.scriptedSortieRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.SupplyTypes.supplyTypeRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.TransAssetTypes.transAssetTypeRemoved, AddressOf keepEditedObject
+        AddHandler clsMain.dataManager.Units.unitRemoved, AddressOf keepEditedObject
         AddHandler clsMain.dataManager.Arcs.arcRemoved, AddressOf removeArc
         AddHandler clsMain.dataManager.ConsumptionClasses.consumptionClassRemoved, AddressOf removeConsumptionClass
         AddHandler clsMain.dataManager.Maps.mapAdded, AddressOf addMap
@@ -417,8 +433,10 @@ Public Class frmMain
     ''' </summary>
     Protected Friend Sub populateInfoPanel(ByVal gameObject As clsGameObject)
 
-        tabPageEdit.Controls.Clear()
-        uc_currentEditControl = Nothing
+        ' The replaced control is disposed, so its handlers on the game's collections do nothing.
+        ' The parentheses pass a copy, as cleanUpEditControl clears the field itself.
+        If uc_currentEditControl IsNot Nothing Then cleanUpEditControl((uc_currentEditControl))
+        gob_editedObject = gameObject
 
         showStatusUserControl(Nothing)
 
@@ -1171,6 +1189,34 @@ Public Class frmMain
     End Function
 
     ''' <summary>
+    ''' The collections tell no binding source of a removal, so each source of the edit control
+    ''' would still count the removed object. Every source that holds the edited object is put
+    ''' back on it, before the edit control's own handlers read their Current.
+    ''' </summary>
+    Private Sub keepEditedObject(ByVal removed As Object, ByVal e As EventArgs)
+        If uc_currentEditControl IsNot Nothing Then keepEditedObject(uc_currentEditControl)
+    End Sub
+
+    Private Sub keepEditedObject(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            For Each b As Binding In c.DataBindings
+                Dim bs As BindingSource = TryCast(b.DataSource, BindingSource)
+                If bs IsNot Nothing AndAlso bs.IndexOf(gob_editedObject) >= 0 Then
+                    If bs.Position >= bs.Count Then
+                        ' Mono reads Current on a move or a reset, which throws while the position is past
+                        ' the end; with the bindings suspended, a reset brings it back within the list.
+                        bs.SuspendBinding()
+                        bs.ResetBindings(False)
+                        bs.ResumeBinding()
+                    End If
+                    bs.Position = bs.IndexOf(gob_editedObject)
+                End If
+            Next
+            keepEditedObject(c)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The removal handlers compare the removed object's name with the name shown in the current
     ''' edit control. On a match, they redisplay whatever the control's binding source now has as
     ''' Current.
@@ -1277,7 +1323,10 @@ Public Class frmMain
 
 
     Public Sub removeScriptedSortie(ss As clsScriptedSortie, e As System.EventArgs)
-
+        ' A sortie has no name, so the sortie itself is compared with the one that was opened.
+        If TypeOf uc_currentEditControl Is ucScriptedSortieEditControl AndAlso ss Is gob_editedObject Then
+            Me.populateInfoPanel(currentAfterRemoval(DirectCast(uc_currentEditControl, ucScriptedSortieEditControl).bs_scriptedSorties))
+        End If
     End Sub
 
 

@@ -190,6 +190,8 @@ Public Class ucArcEditControl
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Public Sub nodeDeleted(gameObject As Object, e As EventArgs)
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
 
         ' Remove node from combo list
         comboNode1.Items.Remove(gameObject)

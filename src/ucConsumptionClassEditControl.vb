@@ -124,6 +124,8 @@ Public Class ucConsumptionClassEditControl
     End Sub
 
     Public Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
         bs_consumptionClasses.ResetBindings(False)
         populateDataGrid()
         Me.Refresh()

@@ -471,6 +471,8 @@ Public Class ucLogNodeEditControl
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
         ' Resets data bindings to reflect the removal of supply types,
         ' transportation asset types, and units.
         uc_UnitEditControl.resetDataBindings()

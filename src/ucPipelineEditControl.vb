@@ -98,6 +98,8 @@ Public Class ucPipelineEditControl
     ''' pipeline's selections are reapplied.
     ''' </summary>
     Public Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
         bs_fromLogNode.ResetBindings(False)
         bs_toUnit.ResetBindings(False)
         bs_supplyTypes.ResetBindings(False)

@@ -87,6 +87,8 @@ Public Class ucPriorityClassEditControl
     End Sub
 
     Public Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
 
         ' Removing a type or posture changes the row set, so the grid is rebuilt rather than just
         ' refreshed.

@@ -109,6 +109,8 @@ Public Class ucScriptedSortieEditControl
     End Sub
 
     Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
         bs_units.ResetBindings(False)
         bs_transAssetTypes.ResetBindings(False)
         bs_logNodes.ResetBindings(False)

@@ -309,6 +309,8 @@ Public Class ucTransAssetTypeEditControl
     ''' Runs when a supply type is removed, so it drops out of the fuel combo and the grid.
     ''' </summary>
     Private Sub ch()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
         resetDataBindings()
     End Sub
 End Class

@@ -284,6 +284,8 @@ Public Class ucUnitEditControl
 
     'Public functions
     Public Sub resetDataBindings()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
 
         bs_units.ResetBindings(False)
         bs_postures.ResetBindings(False)
@@ -294,6 +296,8 @@ Public Class ucUnitEditControl
     End Sub
 
     Public Sub unitRemoved()
+        ' A replaced edit control is disposed, but its handlers stay on the game's collections.
+        If IsDisposed Then Return
 
         populateSupplyTypeGridView()
         Me.Refresh()

@@ -127,16 +127,31 @@ Public Class EditTests
                          answerModalForm(Of Form)("OK", Sub(box) descendants(box).OfType(Of TextBox).Single().Text = name)
                          invoke(list, "btnNew_Click", list, EventArgs.Empty)
                      End Sub
-        Dim deleteRow = Sub(name As String)
+        Dim selectRow = Sub(name As String)
                             Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Name").Value) = name)
                             grid.CurrentCell = row.Cells(0)
                             invoke(list, "DataGridView1_CellClick", grid, New DataGridViewCellEventArgs(0, row.Index))
+                        End Sub
+        Dim deleteRow = Sub(name As String)
+                            selectRow(name)
                             answerModalForm(Of Form)("Yes")
                             invoke(list, "btnDelete_Click", list, EventArgs.Empty)
                         End Sub
 
         member(list, "comboGameObject").SelectedItem = "Unit"
         Assert.Equal({True, True, False, False}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("Is Logistics Node").Value)))
+        ' The unit that New opened is deleted; a node deleted before the one shown leaves it on its own.
+        addRow("X1")
+        deleteRow("X1")
+        Assert.Equal("BDE_2", member(form.currentEditControl, "lblName").Text)
+        member(list, "comboGameObject").SelectedItem = "Node"
+        selectRow("FRONT_NODE")
+        invoke(list, "btnEdit_Click", list, EventArgs.Empty)
+        deleteRow("SEA_POINT")
+        Dim latitude As TextBox = member(form.currentEditControl, "txtLatitude")
+        latitude.Text = "33.3"
+        invoke(latitude, "OnValidating", New System.ComponentModel.CancelEventArgs)
+        Assert.Equal(33.3, clsMain.dataManager.Nodes("FRONT_NODE").Latitude)
 
         member(list, "comboGameObject").SelectedItem = "Supply Type"
         addRow("OIL")
