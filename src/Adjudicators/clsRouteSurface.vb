@@ -325,6 +325,7 @@ Public Class clsRouteSurface
         ' The fuel type is checked first, so a config without one returns 0 even on an infeasible
         ' route, unlike air routes.
         If transAssetConfig.FuelType Is Nothing Then Return 0
+        If c_coreRoute.Count = 0 Then Return 0
         If Not IsFeasible(transAssetConfig) Then Return Double.PositiveInfinity
 
         ' Uses the total distance, not per-arc speeds. Example: 250 / efficiency 10, doubled,
