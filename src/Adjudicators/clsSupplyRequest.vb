@@ -205,11 +205,11 @@ Public Class clsSupplyRequest
 
   ''' <summary>
   ''' Lower origination levels sort first; within a level, higher priority sorts first. For example,
-  ''' priorities 5 and 3 give 3 - 5 = -2, so the priority-5 request comes ahead.
+  ''' priorities 5 and 3 compare 3 against 5 for a negative result, so the priority-5 request comes ahead.
   ''' </summary>
   Public Function CompareTo(ByVal other As clsSupplyRequest) As Integer Implements IComparable(Of clsSupplyRequest).CompareTo
     If (Me.OriginationLevel - other.OriginationLevel) = 0 Then 'level taking precedence
-      Return (other.Priority - Priority) '(priority is opposite)
+      Return other.Priority.CompareTo(Priority) '(priority is opposite)
     Else
       Return Me.OriginationLevel - other.OriginationLevel
     End If
