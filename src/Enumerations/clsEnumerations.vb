@@ -260,6 +260,7 @@ Public Class clsEnumerations
     Public Shared Function getAcrScriptFieldStringFromEnum(ByVal inValue As eArcScriptField) As String
         Select Case inValue
             Case eArcScriptField.IS_OPEN : Return "IS OPEN"
+            Case eArcScriptField.TRAFFIC_CAPACITY : Return "TRAFFIC CAPACITY"
             Case Else : Return inValue.ToString & "Invalid arc script field enumeration"
         End Select
     End Function
