@@ -86,7 +86,7 @@ Namespace Functions
             frac = interval / exp
 
             'Given the fraction, round the fraction but head towards the ideal fraction
-            If frac < 0.5 Then
+            If frac < 1.5 Then
                 interval = 1.0 * exp
             ElseIf frac < 2.5 Then
                 interval = 2.0 * exp
@@ -151,8 +151,11 @@ Namespace Functions
             ' False marks a cursor, so the hotspot fields are used; an icon ignores them and
             ' centres its hotspot.
             tmp.fIcon = False
-            hicon = CreateIconIndirect(tmp)
-            Return New Cursor(hicon)
+            Dim hcur As IntPtr = CreateIconIndirect(tmp)
+            DestroyIcon(hicon)
+            DeleteObject(tmp.hbmMask)
+            DeleteObject(tmp.hbmColor)
+            Return New Cursor(hcur)
         End Function
 
         <DllImport("user32.dll")> _
@@ -161,6 +164,14 @@ Namespace Functions
 
         <DllImport("user32.dll")> _
         Public Shared Function CreateIconIndirect(ByRef icon As IconInfo) As IntPtr
+        End Function
+
+        <DllImport("user32.dll")> _
+        Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+        End Function
+
+        <DllImport("gdi32.dll")> _
+        Private Shared Function DeleteObject(ByVal hObject As IntPtr) As Boolean
         End Function
 #End Region
 
