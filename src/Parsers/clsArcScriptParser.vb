@@ -34,8 +34,8 @@ Public Class clsArcScriptParser
                 Try
 
                     ' Get the row information
-                    row = MyReader.ReadFields
                     iRow += 1
+                    row = MyReader.ReadFields
 
                     ' Check the number of columns for the row.
                     ' Every row has to have a minimum of 4 columns
@@ -120,7 +120,7 @@ Public Class clsArcScriptParser
                     End Select
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
