@@ -280,13 +280,15 @@ Public Class clsConfigurationParser
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     ' Any exception while reading these rows ends parsing with False, whichever
                     ' handler catches it.
-                    MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
+                    MsgBox("Line " & ex.LineNumber.ToString & " is not valid and will be skipped.")
                     Return False
                 Catch ex As System.ArgumentException
                     errorString &= ex.Message & vbCrLf & vbCrLf
+                    MsgBox(errorString)
                     Return False
                 Catch ex As Exception
                     errorString = errorString & ex.Message
+                    MsgBox(errorString)
                     Return False
                 End Try
             Loop
