@@ -39,8 +39,8 @@ Public Class clsConsumptionClassParser
             line = MyReader.ReadFields()
             While Not MyReader.EndOfData
                 Try
-                    line = MyReader.ReadFields()
                     ln = ln + 1
+                    line = MyReader.ReadFields()
 
                     ' Name and description are both required because line(1) is read below without
                     ' a further length check.
@@ -145,7 +145,7 @@ Public Class clsConsumptionClassParser
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     ' A malformed line is skipped, and reading continues with the next line.
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                     loadClass = False
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
