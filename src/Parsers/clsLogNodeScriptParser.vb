@@ -36,8 +36,8 @@ Public Class clsLogNodeScriptParser
 
             While Not MyReader.EndOfData
                 Try
-                    line = MyReader.ReadFields()
                     x = x + 1
+                    line = MyReader.ReadFields()
 
                     ' Four columns are the minimum for any field: node, day, field and one value.
                     ' The quantity fields check for a fifth column in their own cases.
@@ -241,7 +241,7 @@ Public Class clsLogNodeScriptParser
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     ' A malformed line is reported in a dialog rather than added to errorMsgs, and
                     ' reading continues with the next line.
-                    MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
+                    MsgBox("Line " & ex.LineNumber.ToString & " is not valid and will be skipped.")
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
