@@ -58,10 +58,10 @@ Public Class clsPipelineParser
                 ' Each record has its own Try, so an exception drops only that row and reading
                 ' continues.
                 Try
+                    currentLine += 1
+
                     ' Read in the next record
                     fields = MyReader.ReadFields()
-
-                    currentLine += 1
 
                     ' The last used index is 14, so at least 15 fields are needed. A 14-field row
                     ' gives 13 < 14 and is rejected. Extra fields beyond 14 are ignored.
@@ -166,7 +166,7 @@ Public Class clsPipelineParser
                     dm.Pipelines.Add(pipeline)
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
