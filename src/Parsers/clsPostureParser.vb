@@ -43,10 +43,10 @@ Public Class clsPostureParser
             While Not MyReader.EndOfData
                 ' Each record has its own Try, so an exception drops only that row.
                 Try
+                    currentLine += 1
+
                     ' Read in the next record
                     fields = MyReader.ReadFields()
-
-                    currentLine += 1
 
                     ' Name and description are indexed directly, so two fields are needed.
                     If fields.Count < 2 Then
@@ -89,7 +89,7 @@ Public Class clsPostureParser
                     End If
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
