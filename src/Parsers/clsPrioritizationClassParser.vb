@@ -49,8 +49,8 @@ Public Class clsPrioritizationClassParser
                 ' file.
                 Try
 
-                    currentRow = myReader.ReadFields
                     l += 1
+                    currentRow = myReader.ReadFields
 
                     '  Instantiate a new prioritization class and assign values from the file 
                     '  to the empty class.
@@ -182,7 +182,7 @@ Public Class clsPrioritizationClassParser
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
 
-                    errormsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                    errormsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
 
                 Catch ex As ArgumentException
 
