@@ -41,9 +41,8 @@ Public Class clsScriptedSortieParser
             Do While Not myreader.EndOfData
 
                 Try
-                    currentrow = myreader.ReadFields
-
                     ln = ln + 1
+                    currentrow = myreader.ReadFields
 
                     ' All six columns are required, including quantity, even though a missing
                     ' quantity is later given a default.
@@ -77,7 +76,12 @@ Public Class clsScriptedSortieParser
 
                     End If
 
-                    day = Integer.Parse(currentrow(0))
+                    If Not Integer.TryParse(currentrow(0), day) Then
+
+                        errormsgs = errormsgs & "Scripted sortie day on row " & ln.ToString & " is not a whole number.  This scripted sortie will not be loaded." & vbCrLf & vbCrLf
+                        GoTo nextiteration
+
+                    End If
 
                     ' Days are zero-based, so valid days run from 0 to GameDuration - 1. For
                     ' example, with GameDuration 30, day 29 loads and day 30 is rejected.
@@ -196,7 +200,7 @@ Public Class clsScriptedSortieParser
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
 
-                    errormsgs = errormsgs & "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                    errormsgs = errormsgs & "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
 
                 Catch ex As ArgumentException
 
