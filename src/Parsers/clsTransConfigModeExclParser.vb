@@ -25,9 +25,9 @@ Public Class clsTransConfigModeExclParser
             Dim row As Integer = 1
             Do While Not aParser.EndOfData
                 Try
-                    Dim curRow = aParser.ReadFields()
                     row += 1
-                    If curRow.Count < 2 Then
+                    Dim curRow = aParser.ReadFields()
+                    If curRow.Count < 3 Then
                         errorMessages &= "Transportation asset configuration mode exclusion defined on row " & row.ToString & " does not have the minimum number of required fields defined.  This transportation asset type exclusion will not be loaded." & vbNewLine & vbNewLine
                         GoTo Proceed
                     End If
