@@ -23,8 +23,8 @@ Public Class clsUnitParser
 
             Do While Not aParser.EndOfData
                 Try
-                    curRow = aParser.ReadFields()
                     rowIndex += 1
+                    curRow = aParser.ReadFields()
                     ' Rows with fewer than four fields are skipped entirely.
                     If curRow.Count < 4 Then
                         errorMsgs &= "Unit defined on row " & rowIndex.ToString & " does not have the minimum number of required fields defined.  This unit will not be loaded." & vbNewLine & vbNewLine
@@ -66,7 +66,9 @@ Public Class clsUnitParser
                     End If
 
                     'check whether boolean expression is valid.
-                    If Not isValidBooleanExpression(curRow(4)) Then
+                    If curRow.Count < 5 Then
+                        isLogNode = False
+                    ElseIf Not isValidBooleanExpression(curRow(4)) Then
                         errorMsgs &= curRow(4).ToString & ": Invalid boolean expression for unit " & curUnit.Name & " for isLogNode flag.  This will be set to FALSE." & vbNewLine & vbNewLine
                         isLogNode = False
                     Else
@@ -82,7 +84,7 @@ Public Class clsUnitParser
                     End If
 
                 Catch ex As MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
