@@ -37,8 +37,8 @@ Namespace Parsers
                 While Not MyReader.EndOfData
                     Try
 
-                        line_fields = MyReader.ReadFields
                         ln = ln + 1
+                        line_fields = MyReader.ReadFields
 
                         ' Unit, day, field name and one value are the minimum. Location, supply
                         ' increment and logistics node rows need a fifth field, checked in their
@@ -83,7 +83,10 @@ Namespace Parsers
                             Continue While
                         End If
 
-                        date_index = Integer.Parse(line_fields(1))
+                        If Not Integer.TryParse(line_fields(1), date_index) Then
+                            errormsgs = errormsgs & "Unit scripted day on row " & ln.ToString & ", " & line_fields(1) & " is not a whole number.  This unit script will not be loaded." & vbCrLf & vbCrLf
+                            Continue While
+                        End If
                         ' Days are indexed from 0, so with a GameDuration of 30 the last valid day
                         ' is 29.
                         If date_index > dm.GameDuration - 1 Then
@@ -365,7 +368,7 @@ Namespace Parsers
                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                         ' TextFieldParser throws this for a line it cannot split. Only that row is
                         ' lost, and reading continues with the next line.
-                        errormsgs = errormsgs & "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                        errormsgs = errormsgs & "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
 
                     Catch ex As ArgumentException
                         errormsgs = errormsgs & ex.Message & vbCrLf & vbCrLf
