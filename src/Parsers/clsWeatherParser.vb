@@ -29,6 +29,10 @@ Namespace Parsers
 
                 'read just the column headings
                 line_fields = MyReader.ReadFields()
+                If line_fields Is Nothing Then
+                    errorMsgs = errorMsgs & "First line of weather file must define weather states." & vbCrLf & vbCrLf
+                    Exit Sub
+                End If
 
                 'first verify that the header is "Weather States"
                 If Not LCase(line_fields(0)) = "weather states" Then
@@ -54,13 +58,14 @@ Namespace Parsers
                 'now read the rest of the lines as data points
                 'ignore the column headings line
                 MyReader.ReadLine()
+                ln = ln + 1
 
                 ' Data starts on the line after the column headings, which ReadLine consumed
                 ' without parsing.
                 While Not MyReader.EndOfData
                     Try
-                        line_fields = MyReader.ReadFields
                         ln = ln + 1
+                        line_fields = MyReader.ReadFields
 
                         ' Month, day, sea state and weather state are all required as columns,
                         ' even when the cells are empty.
@@ -105,7 +110,7 @@ Namespace Parsers
                         ElseIf Len(line_fields(2)) = 0 Then
                             errorMsgs = errorMsgs & "No sea state defined in weather data on line " & ln.ToString & ". It will default to " & (0).ToString & "." & vbCrLf & vbCrLf
                             dm.Weather.setSeaState(date_index, 0)
-                        ElseIf Not IsNumeric(line_fields(2)) Then
+                        ElseIf Not Integer.TryParse(line_fields(2), Nothing) Then
                             errorMsgs = errorMsgs & "Sea state defined in weather data on line " & ln.ToString & " is not numeric.  It will default to " & (0).ToString & "." & vbCrLf & vbCrLf
 
                             dm.Weather.setSeaState(date_index, 0)
@@ -140,7 +145,7 @@ Namespace Parsers
 
                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                         ' The malformed line is skipped and reading continues with the next one.
-                        errorMsgs = errorMsgs & "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                        errorMsgs = errorMsgs & "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
 
                     Catch ex As ArgumentException
                         errorMsgs = errorMsgs & ex.Message & vbCrLf & vbCrLf
