@@ -99,6 +99,8 @@ Public Class clsAdjudicationWriter
             If File.Exists(filePath) Then fs = File.Open(filePath, FileMode.Open)
         Catch ex As IOException
             Return Environment.NewLine & ex.Message
+        Catch ex As UnauthorizedAccessException
+            Return Environment.NewLine & ex.Message
         Finally
             ' The handle is closed here so the check does not itself lock the file before writing.
             If fs IsNot Nothing Then
