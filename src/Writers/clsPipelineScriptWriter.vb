@@ -36,10 +36,10 @@ Public Class clsPipelineScriptWriter
             For t As Integer = 1 To duration - 1
                 ' Each field is checked on its own, so one day can produce up to three rows for
                 ' the same pipeline.
-                If Not pipeline.Script.getFromLogNode(t).Equals(pipeline.Script.getFromLogNode(t - 1)) Then
+                If pipeline.Script.getFromLogNode(t) IsNot Nothing AndAlso Not Object.Equals(pipeline.Script.getFromLogNode(t), pipeline.Script.getFromLogNode(t - 1)) Then
                     sb.AppendLine(clsStringFunctions.commaSeparate(pipeline.Name, t.ToString, clsEnumerations.getPipelineScriptFieldStringFromEnum(clsEnumerations.ePipelineScriptField.FROM_UNIT), pipeline.Script.getFromLogNode(t).Name))
                 End If
-                If Not pipeline.Script.getToUnit(t).Equals(pipeline.Script.getToUnit(t - 1)) Then
+                If pipeline.Script.getToUnit(t) IsNot Nothing AndAlso Not Object.Equals(pipeline.Script.getToUnit(t), pipeline.Script.getToUnit(t - 1)) Then
                     sb.AppendLine(toUnitLine(pipeline, t))
                 End If
                 If pipeline.Script.getIsOpen(t) <> pipeline.Script.getIsOpen(t - 1) Then
