@@ -342,6 +342,7 @@ Public Class clsArc
                     Return True
 
             End Select
+            Return False
         End If
 
         If (Node2 Is Nothing) Then
@@ -356,6 +357,7 @@ Public Class clsArc
                     Return True
 
             End Select
+            Return False
         End If
 
 
@@ -378,8 +380,11 @@ Public Class clsArc
                         Return (inMode = eNetworkMode.HIGHWAY) Or (inMode = eNetworkMode.CROSS_COUNTRY)
                 End Select
 
-            ' A shore Node1 accepts any mode, whatever Node2's domain is.
+            ' A shore Node1 accepts any mode, unless Node2 is sea, which allows only SEA, or land,
+            ' which allows only the land modes.
             Case eGameObjectDomain.SHORE
+                If Node2.Domain = eGameObjectDomain.SEA Then Return inMode = eNetworkMode.SEA
+                If Node2.Domain = eGameObjectDomain.LAND Then Return (inMode = eNetworkMode.HIGHWAY) Or (inMode = eNetworkMode.CROSS_COUNTRY)
                 Return True
         End Select
 
@@ -575,7 +580,7 @@ Public Class clsArc
     ''' </summary>
     Private Sub catchTimeChangeEvent(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles MyBase.PropertyChanged
         If e.PropertyName = "Day" Then
-            MyBase.NotifyPropertyChanged("isOpen")
+            MyBase.NotifyPropertyChanged("IsOpen")
         End If
     End Sub
 
