@@ -32,7 +32,7 @@ Public Class clsCoordinate
         vector = clsMathFunctions.unitVector(vector)
 
         d_latitude = clsMathFunctions.radiansToDegrees(Math.Asin(vector(2)))
-        If vector(0) = 0 Then
+        If vector(0) = 0 AndAlso vector(1) = 0 Then
             d_longitude = 0
         Else
             d_longitude = clsMathFunctions.radiansToDegrees(Math.Atan2(vector(1), vector(0)))
@@ -60,9 +60,9 @@ Public Class clsCoordinate
             ' ±180 is kept.
             Dim normalizedVal As Double = value Mod 360
             If Math.Abs(normalizedVal) > 180 Then
-                value = normalizedVal - Math.Sign(normalizedVal) * 360
+                normalizedVal = normalizedVal - Math.Sign(normalizedVal) * 360
             End If
-            d_longitude = value
+            d_longitude = normalizedVal
         End Set
     End Property
 
@@ -147,8 +147,8 @@ Public Class clsCoordinate
         Dim arcDiff = longitude1 - longitude2
 
         'take the shorter path across the dateline (Ex: 169 to -150 (11 degrees))
-        If Math.Abs(longitude2 - longitude1) < Math.Abs(arcDiff) Then
-            Return longitude2 - longitude1
+        If Math.Abs(arcDiff - Math.Sign(arcDiff) * 360) < Math.Abs(arcDiff) Then
+            Return arcDiff - Math.Sign(arcDiff) * 360
         Else
             Return arcDiff
         End If
