@@ -981,9 +981,8 @@ Public Class clsDataManager
             End If
         Next
         For Each ss In ssToDelete
-            ' These sorties are removed from the list directly, so scriptedSortieRemoved is not
-            ' raised for them. This differs from the transportation asset type and unit handlers.
-            Me.l_scriptedSorties.Remove(ss)
+            ' Goes through removeScriptedSortie so listeners are told about each removed sortie.
+            Me.removeScriptedSortie(ss)
         Next
         'remove this supply type from the supply prioritizations
         For Each spc As clsSupplyPrioritizationClass In Me.c_supplyPrioritizationClasses
