@@ -516,13 +516,14 @@ Public Class clsLogNode
             ' Limit the amount filled based on route capacity
             If request.supplyType.weight(amount) > routeFlowLeft Then amount = routeFlowLeft / request.supplyType.weight(1)
             ' is there enough supply available to deliver this amount - limits the amount delivered based on on hand inventory
-            amount = Math.Min(amount, Me.onHand(request.supplyType))
-            amount = Math.Min(amount, Me.flowRemaining(request.supplyType))
+            Dim alreadyFilled As Double = amountSortiesFill.Where(Function(p) p.Key.supplyType.Equals(request.supplyType)).Sum(Function(p) p.Value)
+            amount = Math.Min(amount, Me.onHand(request.supplyType) - alreadyFilled)
+            amount = Math.Min(amount, Me.flowRemaining(request.supplyType) - alreadyFilled)
             ' if amount >0, store, adjust # of sorties left, and continue to next request
             If amount > 0 Then
                 ' A request listed twice would throw here, since the dictionary rejects a
-                ' duplicate key. Amounts are capped by onHand and flowRemaining but are not
-                ' deducted in this loop.
+                ' duplicate key. Amounts are capped by onHand and flowRemaining, less what
+                ' earlier requests of the same supply type took in this loop.
                 amountSortiesFill.Add(request, amount)
                 sortiesLeft -= (amount / transConfig(request.supplyType))
                 ' when integerBase handling, nonfull sorties will be added together and sent back as the cheapest route
