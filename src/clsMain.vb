@@ -68,6 +68,7 @@ Public Class clsMain
         ' A request made while a run is in progress is dropped rather than queued. RunWorkerAsync
         ' would throw if the worker were busy.
         If Not bw_adjudication.IsBusy Then
+            i_dayAtAdjudicationStart = dataManager.CurrentDay
             bw_adjudication.RunWorkerAsync(dataManager.CurrentDay)
         End If
     End Sub
@@ -79,6 +80,7 @@ Public Class clsMain
             'If the requested day is greater than the current day, then the user is wanting to adjudicate.
             If dataManager.CurrentDay = dataManager.GameDuration - 1 Then Exit Sub ' data manager is already at the last day -- can't go forward.
             If Not bw_adjudication.IsBusy Then
+                i_dayAtAdjudicationStart = dataManager.CurrentDay
                 bw_adjudication.RunWorkerAsync(newDay)
             End If
         Else
