@@ -255,9 +255,9 @@ Public Class clsPipeline
 	''' </summary>
 	Private Sub catchTimeChangeEvent(sender As Object, e As PropertyChangedEventArgs) Handles MyBase.PropertyChanged
 		If e.PropertyName = "Day" Then
-			NotifyPropertyChanged("fromUnit")
-			NotifyPropertyChanged("toUnit")
-			NotifyPropertyChanged("isOpen")
+			NotifyPropertyChanged("FromLogNode")
+			NotifyPropertyChanged("ToUnit")
+			NotifyPropertyChanged("IsOpen")
 		End If
 	End Sub
 
