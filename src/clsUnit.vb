@@ -77,14 +77,18 @@ Public Class clsUnit
         End Get
         Set(ByVal value As String)
             ' A missing file reverts to the default icon and keeps the previous filename.
+            Dim oldImage As Image = Me.c_icon.BackgroundImage
             If System.IO.File.Exists(value) Then
                 Me.s_iconFilename = value
-                Me.c_icon.BackgroundImage = Image.FromFile(Me.s_iconFilename)
+                Using loaded As Image = Image.FromFile(Me.s_iconFilename)
+                    Me.c_icon.BackgroundImage = New Bitmap(loaded)
+                End Using
 
             Else
                 Me.c_icon.BackgroundImage = My.Resources.unknownUnitIcon
 
             End If
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         End Set
     End Property
@@ -357,9 +361,11 @@ Public Class clsUnit
         ' time and fuel of its deliveries. Example: 10 on hand at distance 100 plus 30 received at
         ' 200 gives (10*100 + 30*200) / 40 = 175. These three lines must run before OnHand is
         ' increased, because each uses the old on-hand amount as its weight.
-        Me.OnHandDistance(supplyType) = (Me.OnHand(supplyType) * Me.OnHandDistance(supplyType) + amount * distance) / (Me.OnHand(supplyType) + amount)
-        Me.OnHandTravelTime(supplyType) = (Me.OnHand(supplyType) * Me.OnHandTravelTime(supplyType) + amount * time) / (Me.OnHand(supplyType) + amount)
-        Me.OnHandFuelSpend(supplyType) = (Me.OnHand(supplyType) * Me.OnHandFuelSpend(supplyType) + amount * avgFuelUsed) / (Me.OnHand(supplyType) + amount)
+        If Me.OnHand(supplyType) + amount > 0 Then
+            Me.OnHandDistance(supplyType) = (Me.OnHand(supplyType) * Me.OnHandDistance(supplyType) + amount * distance) / (Me.OnHand(supplyType) + amount)
+            Me.OnHandTravelTime(supplyType) = (Me.OnHand(supplyType) * Me.OnHandTravelTime(supplyType) + amount * time) / (Me.OnHand(supplyType) + amount)
+            Me.OnHandFuelSpend(supplyType) = (Me.OnHand(supplyType) * Me.OnHandFuelSpend(supplyType) + amount * avgFuelUsed) / (Me.OnHand(supplyType) + amount)
+        End If
 
         Me.OnHand(supplyType) += amount
 
