@@ -4,6 +4,7 @@ Public Class frmPreferenceDialog
 
     Private associatedMapControl As ucMapControl
     Private logNetPens As Dictionary(Of clsSupplyType, Pen)
+    Private shownSupplyType As Object
 
     Public Sub New()
 
@@ -43,9 +44,13 @@ Public Class frmPreferenceDialog
         If Me.logNetPens Is Nothing Then
             Return
         End If
+        If Me.shownSupplyType IsNot Nothing AndAlso UcPenBuilderLogTree.thePen IsNot Nothing Then
+            logNetPens(Me.shownSupplyType) = UcPenBuilderLogTree.thePen
+        End If
         ' Every supply type in the list needs a pen in the dictionary, or the lookup throws.
         UcPenBuilderLogTree.thePen = logNetPens(ComboBoxSupplyType.SelectedItem)
         UcPenBuilderLogTree.labelText = ComboBoxSupplyType.SelectedItem.name
+        Me.shownSupplyType = ComboBoxSupplyType.SelectedItem
     End Sub
 
     Private Sub ComboBoxSupplyType_DropDown(sender As Object, e As EventArgs) Handles ComboBoxSupplyType.DropDown
@@ -61,12 +66,16 @@ Public Class frmPreferenceDialog
     ''' Runs on Shown, not Load, so pens are read fresh each time the dialog appears.
     ''' </summary>
     Private Sub frmPreferenceDialog_Load(sender As Object, e As EventArgs) Handles Me.Shown
+        Me.shownSupplyType = Nothing
         LoadFromMapControl(associatedMapControl)
+        If ComboBoxSupplyType.SelectedItem IsNot Nothing Then
+            ComboBoxSupplyType_SelectedIndexChanged(Me, EventArgs.Empty)
+        End If
     End Sub
 
     Private Sub ButtonOk_Click(sender As Object, e As EventArgs) Handles ButtonOk.Click
         ' Store the pen being edited for the selected supply type first; pens are otherwise
-        ' written back only when the drop-down opens, so the last edit would be lost.
+        ' written back only when the drop-down opens or the selection changes, so the last edit would be lost.
         ComboBoxSupplyType_DropDown(Me, Nothing)
         My.Settings.BrushNodeSize = Me.nudBrushSize.Value
         My.Settings.BrushLandNode = UcBrushBuilderLand.theBrush.Color
