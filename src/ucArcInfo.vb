@@ -149,7 +149,10 @@ Public Class ucArcInfo
         grfObject.Clear(System.Drawing.SystemColors.Control)
 
         'Draw the ball
-        grfObject.FillEllipse(New Drawing.SolidBrush(fillColor), 0, 0, diam, diam)
+        Using fillBrush As New Drawing.SolidBrush(fillColor)
+            grfObject.FillEllipse(fillBrush, 0, 0, diam, diam)
+        End Using
+        grfObject.Dispose()
     End Sub
 
     Private Sub PanelRiskScore_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
