@@ -62,9 +62,17 @@ Public Class ucBrushBuilder
             ' from (19, 8).
             Dim thispoint As Point = New Point(PanelPreview.Width / 2, PanelPreview.Height / 2)
             c_graphics.FillEllipse(theBrush, CInt(thispoint.X - Me.brushSize / 2), CInt(thispoint.Y - Me.brushSize / 2), Me.brushSize, Me.brushSize)
+            c_graphics.Dispose()
 
         End If
 
+    End Sub
+
+    Private Sub PanelPreview_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PanelPreview.Paint
+        If Not IsNothing(Me.theBrush) Then
+            Dim thispoint As Point = New Point(PanelPreview.Width / 2, PanelPreview.Height / 2)
+            e.Graphics.FillEllipse(theBrush, CInt(thispoint.X - Me.brushSize / 2), CInt(thispoint.Y - Me.brushSize / 2), Me.brushSize, Me.brushSize)
+        End If
     End Sub
 
 End Class
