@@ -102,8 +102,17 @@ Public Class ucGameObjectSummaryView
 
         'select row
         If Not DataGridView1.Columns.Contains("Name") Then
-            'name column not included in current table, select first row
-            DataGridView1.Rows(0).Selected = True
+            'name column not included in current table, find name on the bound game object (latest match, else first row)
+            Dim i_found As Integer = 0
+            Dim i_obj As Integer
+            For i_obj = DataGridView1.Rows.Count - 1 To 0 Step -1
+                Dim objBound As clsGameObject = TryCast(DataGridView1.Rows(i_obj).DataBoundItem, clsGameObject)
+                If objBound IsNot Nothing AndAlso objBound.Name = name Then
+                    i_found = i_obj
+                    Exit For
+                End If
+            Next i_obj
+            DataGridView1.Rows(i_found).Selected = True
         Else
             'name column included...find name
             Dim i_row As Integer
