@@ -93,9 +93,11 @@ Public Class ucLogNodeInfo
             Dim grouplimfacbyday = From row In resultDSlognode.GetLognodeTransportHistoryRows _
                                         Group By day = row.Day Into thing = Group _
                                         Select day, maxUtil = (Aggregate row In thing Into Max(row.Utilization))
-            ' The maxima are not reset per day, so a day with no rows repeats the previous day's
-            ' values. Day 0 starts from the current-day maxima.
+            ' The maxima are reset per day, so a day with no rows plots 0.
             For day = 0 To clsMain.dataManager.GameDuration - 1
+                maxFlow = 0
+                maxOnHand = 0
+                maxUtilization = 0
                 Dim flowList = From row In resultDSlognode.GetLognodeSupplyHistoryRows _
                                Where row.Day = day And Not row.IsPpnFlowNull _
                                Select row.PpnFlow
@@ -132,9 +134,12 @@ Public Class ucLogNodeInfo
         ' Rescales so a risk equal to RiskZeroForUtilization maps to 0 and a risk of 1 maps to 1.
         ' With a setting of 0.5, a risk of 0.75 gives 0.25 / 0.5 = 0.5.
         Dim col As Color = Functions.clsMathFunctions.riskColor((limFacRisk - My.Settings.RiskZeroForUtilization) / (1 - My.Settings.RiskZeroForUtilization))
-        Dim panelGraphics As Graphics = Me.PanelRiskBall.CreateGraphics
-        panelGraphics.Clear(SystemColors.Control)
-        panelGraphics.FillEllipse(New SolidBrush(col), 0, 0, CSng(x), CSng(x))
+        Using panelGraphics As Graphics = Me.PanelRiskBall.CreateGraphics
+            panelGraphics.Clear(SystemColors.Control)
+            Using ballBrush As New SolidBrush(col)
+                panelGraphics.FillEllipse(ballBrush, 0, 0, CSng(x), CSng(x))
+            End Using
+        End Using
 
     End Sub
 
