@@ -72,6 +72,7 @@ Public Class ucMapControl
     Private d_iconNeighborhood As Double    'factor by which to multiply an icon's height and width to represent the extents of its neighborhood
     Private c_graphics As Graphics
     Private c_panelBuffer As BufferedGraphics
+    Private c_panelTarget As Graphics
 
     Private c_map As clsMap
     Private e_MapMode As Enumerations.clsEnumerations.eMapMode  'indicates the current map mode
@@ -429,7 +430,10 @@ Public Class ucMapControl
         ' Drawing goes to c_graphics off screen and appears only when Render is called. The
         ' constructor must call this before any redraw, because redrawMap assumes that c_graphics
         ' exists.
-        c_panelBuffer = myBufferContext.Allocate(panelMap.CreateGraphics, panelMap.DisplayRectangle)
+        If c_panelBuffer IsNot Nothing Then c_panelBuffer.Dispose()
+        If c_panelTarget IsNot Nothing Then c_panelTarget.Dispose()
+        c_panelTarget = panelMap.CreateGraphics
+        c_panelBuffer = myBufferContext.Allocate(c_panelTarget, panelMap.DisplayRectangle)
         c_graphics = c_panelBuffer.Graphics
 
 
@@ -484,13 +488,17 @@ Public Class ucMapControl
                                     If arc.IsOpen Then
                                         c_graphics.DrawLine(PenRoad, p1.X, p1.Y, p2.X, p2.Y)
                                     Else
-                                        c_graphics.DrawLine(PenRoadClosed, p1.X, p1.Y, p2.X, p2.Y)
+                                        Using penClosed As Pen = PenRoadClosed
+                                            c_graphics.DrawLine(penClosed, p1.X, p1.Y, p2.X, p2.Y)
+                                        End Using
                                     End If
                                 Case Enumerations.clsEnumerations.eNetworkMode.SEA
                                     If arc.IsOpen Then
                                         c_graphics.DrawLine(PenSeaLane, p1.X, p1.Y, p2.X, p2.Y)
                                     Else
-                                        c_graphics.DrawLine(PenSeaLaneClosed, p1.X, p1.Y, p2.X, p2.Y)
+                                        Using penClosed As Pen = PenSeaLaneClosed
+                                            c_graphics.DrawLine(penClosed, p1.X, p1.Y, p2.X, p2.Y)
+                                        End Using
                                     End If
                             End Select
 
@@ -558,7 +566,9 @@ Public Class ucMapControl
                                 If ppl.IsOpen Then
                                     c_graphics.DrawLine(PenPipeline, p1.X, p1.Y, p2.X, p2.Y)
                                 Else
-                                    c_graphics.DrawLine(PenClosedPipeline, p1.X, p1.Y, p2.X, p2.Y)
+                                    Using penClosed As Pen = PenClosedPipeline
+                                        c_graphics.DrawLine(penClosed, p1.X, p1.Y, p2.X, p2.Y)
+                                    End Using
                                 End If
                             End If
                         End If
@@ -644,13 +654,15 @@ Public Class ucMapControl
             Dim pTextEnd As New Point(pTextStartOrig.X + Len(unit.Name) * 8, pTextStartOrig.Y + 8)
 
             'create font
-            Dim unitFont As New Font("Consolas", 8, FontStyle.Regular)
+            Using unitFont As New Font("Consolas", 8, FontStyle.Regular)
 
-            'create brush
-            Dim Brush As New Drawing.Drawing2D.LinearGradientBrush(pTextStartOrig, pTextEnd, Color.Black, Color.Black)
+                'create brush
+                Using Brush As New Drawing.Drawing2D.LinearGradientBrush(pTextStartOrig, pTextEnd, Color.Black, Color.Black)
 
-            'draw the string
-            c_graphics.DrawString(unit.Name, unitFont, Brush, pTextStartOrig)
+                    'draw the string
+                    c_graphics.DrawString(unit.Name, unitFont, Brush, pTextStartOrig)
+                End Using
+            End Using
 
         Next
 
@@ -668,14 +680,18 @@ Public Class ucMapControl
                     ' lines run backwards along the path.
                     Dim p1 As Point = coordinateToPixel(c_measurePoints.ElementAt(i - 1))
                     Dim p2 As Point = coordinateToPixel(c_measurePoints.ElementAt(i))
-                    c_graphics.DrawLine(New Pen(Brushes.Yellow, 5), p1.X, p1.Y, p2.X, p2.Y)
+                    Using measurePen As New Pen(Brushes.Yellow, 5)
+                        c_graphics.DrawLine(measurePen, p1.X, p1.Y, p2.X, p2.Y)
+                    End Using
                 Next
             End If
 
             ' draw the dots
             For Each coord As clsCoordinate In c_measurePoints
                 Dim p As Point = coordinateToPixel(coord)
-                c_graphics.FillEllipse(New SolidBrush(Color.Red), p.X - 4, p.Y - 4, 8, 8)
+                Using dotBrush As New SolidBrush(Color.Red)
+                    c_graphics.FillEllipse(dotBrush, p.X - 4, p.Y - 4, 8, 8)
+                End Using
             Next
 
             'draw the distance in 12-point bold black at the location of the last point
@@ -683,9 +699,11 @@ Public Class ucMapControl
                 ' Peek is the most recently added point, where the running total is shown.
                 Dim p As Point = coordinateToPixel(c_measurePoints.Peek)
                 p.Y = p.Y - 4
-                Dim objfont As New Font("Consolas", 12, FontStyle.Bold)
-                Dim objbrush As New SolidBrush(Color.Black)
-                c_graphics.DrawString(d_measureDist.ToString("0.0") & " km", objfont, objbrush, p)
+                Using objfont As New Font("Consolas", 12, FontStyle.Bold)
+                    Using objbrush As New SolidBrush(Color.Black)
+                        c_graphics.DrawString(d_measureDist.ToString("0.0") & " km", objfont, objbrush, p)
+                    End Using
+                End Using
             End If
 
         End If
@@ -1267,14 +1285,14 @@ Public Class ucMapControl
         d_eastLon = d_eastLon + east
         d_westLon = d_westLon + east
 
-        'if (d_southLat + north) < -90 then set d_southLat to -90
-        If (d_southLat + north) < -90 Then
+        'if d_southLat < -90 then set d_southLat to -90
+        If d_southLat < -90 Then
             d_southLat = -90
             d_northLat = -90 + diffLat
         End If
 
-        'if (d_northLat + north) > 90 then set d_northLat to 90
-        If (d_northLat + north) > 90 Then
+        'if d_northLat > 90 then set d_northLat to 90
+        If d_northLat > 90 Then
             d_northLat = 90
             d_southLat = 90 - diffLat
         End If
@@ -1479,6 +1497,10 @@ Public Class ucMapControl
 
         Next
 
+        objpen.Dispose()
+        objBrush.Dispose()
+        objFont.Dispose()
+
     End Sub
 
     'computes a "reasonable" interval that would be labeld in degrees
@@ -1514,8 +1536,8 @@ Public Class ucMapControl
         'compute the unit interval within dPowOfTen for dInterval
         dUnitInterval = dInterval / dPowOfTen
 
-        If dUnitInterval < 1 / 2 Then
-            'if the unit value is below 1/2 then return 1*dPowOfTen
+        If dUnitInterval < (1 + 1 / 2) Then
+            'if the unit value is below 1 1/2 then return 1*dPowOfTen
             prettyIntervals = 1 * dPowOfTen
         ElseIf dUnitInterval < (2 + 1 / 2) Then
             prettyIntervals = 2 * dPowOfTen
@@ -1570,6 +1592,9 @@ Public Class ucMapControl
 
         'create a new buffer
         updateGraphicsBuffer()
+
+        'a zero-sized panel (minimized window) keeps the current view and the old size
+        If panelMap.Width = 0 OrElse panelMap.Height = 0 Then Exit Sub
 
         'adjust the map to resize the latitude/longitude quad
         'Keep center the same, maintain longitude extent, and adjust latitude extent.
