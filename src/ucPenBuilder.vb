@@ -43,6 +43,7 @@ Public Class ucPenBuilder
         PanelPreview.Refresh()
         c_graphics = PanelPreview.CreateGraphics()
         c_graphics.DrawLine(thePen, New Point(0, PanelPreview.Height / 2), New Point(PanelPreview.Width, PanelPreview.Height / 2))
+        c_graphics.Dispose()
     End Sub
 
     '' start of program redraw
@@ -57,5 +58,11 @@ Public Class ucPenBuilder
         Dim newPen As Pen = New Pen(thePen.Color, nudSize.Value)
         thePen = newPen
         redrawPanel()
+    End Sub
+
+    '' panel repaint
+    Private Sub PanelPreview_Paint(sender As Object, e As PaintEventArgs) Handles PanelPreview.Paint
+        If thePen Is Nothing Then Return
+        e.Graphics.DrawLine(thePen, New Point(0, PanelPreview.Height / 2), New Point(PanelPreview.Width, PanelPreview.Height / 2))
     End Sub
 End Class
