@@ -53,8 +53,8 @@ Public Class ucPipelineEditControl
     ' selects their first items before the bindings show the pipeline's own units.
     Private Sub comboFromUnit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboFromLogNode.SelectionChangeCommitted
         Dim pipeline As clsPipeline = DirectCast(bs_pipelines.Current, clsPipeline)
-        Dim unit As clsUnit = dataManager.Units(comboFromLogNode.Text)
-        pipeline.FromLogNode = CType(unit, clsLogNode)
+        Dim logNode As clsLogNode = DirectCast(comboFromLogNode.SelectedItem, clsLogNode)
+        pipeline.FromLogNode = logNode
         lblName.Select()
         ' The pipeline's endpoints changed, so the map route is redrawn.
         mainForm.MapControl.redrawMap()
