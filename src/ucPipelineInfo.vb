@@ -15,7 +15,9 @@ Public Class ucPipelineInfo
                            Where pipeHistory.PipelineName = c_pipeline.Name And Not pipeHistory.IsUtilizationNull
                            Select pipeHistory
 
-        ' With no rows, the chart and the stored utilization keep their previous values.
+        ' With no rows, the chart is left empty and the stored utilization is 0.
+        ChartUtilization.Series.Clear()
+        d_utilization = 0
         If pipelineData.Count > 0 Then
 
             ChartUtilization.Series.Clear()
@@ -36,6 +38,8 @@ Public Class ucPipelineInfo
             End If
         End If
 
+        PanelRiskBall.Invalidate()
+
     End Sub
 
     Private Sub drawRiskMarker(utilization As Double)
@@ -47,15 +51,17 @@ Public Class ucPipelineInfo
         riskScore = (utilization - My.Settings.RiskZeroForUtilization) / (1.0R - My.Settings.RiskZeroForUtilization)
 
         Dim markerColor As Color = clsMathFunctions.riskColor(riskScore)
-        Dim graphics = PanelRiskBall.CreateGraphics
-
-        graphics.Clear(SystemColors.Control)
-        graphics.FillEllipse(New SolidBrush(markerColor), 0, 0, markerWidth, markerWidth)
+        Using graphics = PanelRiskBall.CreateGraphics
+            Using markerBrush As New SolidBrush(markerColor)
+                graphics.Clear(SystemColors.Control)
+                graphics.FillEllipse(markerBrush, 0, 0, markerWidth, markerWidth)
+            End Using
+        End Using
     End Sub
 
     Private Sub PanelRiskScore_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
 
-        ' Repaints from the stored value, because displayPipeline never invalidates the panel.
+        ' Repaints from the stored value set by displayPipeline.
         drawRiskMarker(d_utilization)
 
     End Sub
