@@ -93,7 +93,9 @@ Public Class ucPriorityClassEditControl
         ' Removing a type or posture changes the row set, so the grid is rebuilt rather than just
         ' refreshed.
         bs_supplyPrioritizationClasses.ResetBindings(False)
-        populateDataGrid()
+        If bs_supplyPrioritizationClasses.Current IsNot Nothing Then
+            populateDataGrid()
+        End If
 
         Refresh()
     End Sub
