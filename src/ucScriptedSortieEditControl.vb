@@ -124,8 +124,8 @@ Public Class ucScriptedSortieEditControl
         Dim supplyType As clsSupplyType = cboSupplyType.SelectedItem
         Dim scriptedSortie As clsScriptedSortie = bs_scriptedSorties.Current
 
-        ' If either combo has no selection, both labels keep their previous text.
-        If transport IsNot Nothing AndAlso supplyType IsNot Nothing Then
+        ' If either combo has no selection or there is no current sortie, both labels keep their previous text.
+        If transport IsNot Nothing AndAlso supplyType IsNot Nothing AndAlso scriptedSortie IsNot Nothing Then
             LabelCapacity.Text = "Capacity: " & transport(supplyType).ToString()
             ' A zero capacity means this transport cannot carry this supply type, so it is
             ' reported instead of being used as a divisor.
