@@ -69,7 +69,7 @@ Public Class ucSupplyTypeEditControl
             chkIsLiquid.Enabled = False
 
         Else
-            chkIsLiquid.Enabled = True
+            chkIsLiquid.Enabled = comboSupplyClass.Enabled
         End If
         lblName.Select()
 
@@ -84,6 +84,8 @@ Public Class ucSupplyTypeEditControl
             For Each ctl As Control In TableLayoutPanel1.Controls
                 ctl.Enabled = True
             Next
+            If comboSupplyClass.SelectedItem = Enumerations.clsEnumerations.eSupplyClass.CLASS_III Then chkIsLiquid.Enabled = False
+            txtWtPerVol.Enabled = chkIsLiquid.Checked
         Else
             For Each ctl As Control In TableLayoutPanel1.Controls
                 ' Read-only mode keeps only the name, the description and its label enabled.
