@@ -192,6 +192,7 @@ Public Class ucUnitEditControl
             ' Only the file path is stored. The image file is not loaded here.
             myUnit.IconFilename = myOpenFileDialog.FileName
         End If
+        myOpenFileDialog.Dispose()
     End Sub
 
 
@@ -290,6 +291,8 @@ Public Class ucUnitEditControl
         bs_units.ResetBindings(False)
         bs_postures.ResetBindings(False)
         bs_supplyPrioritizationClasses.ResetBindings(False)
+        bs_supplyTypes.ResetBindings(False)
+        bs_consumptionClasses.ResetBindings(False)
         populateSupplyTypeGridView()
 
         Me.Refresh()
