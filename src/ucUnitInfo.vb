@@ -58,8 +58,10 @@ Public Class ucUnitInfo
             drawRiskMarker(unit.RequiredDaysOfSupply, d_minimumDaysSupply)
         Catch ex As System.InvalidOperationException
             'there is no data available
-            Dim gfx As Graphics = PanelRiskScore.CreateGraphics
-            gfx.Clear(Color.White)
+            d_minimumDaysSupply = Double.NaN
+            Using gfx As Graphics = PanelRiskScore.CreateGraphics
+                gfx.Clear(Color.White)
+            End Using
         End Try
 
     End Sub
@@ -87,15 +89,20 @@ Public Class ucUnitInfo
 
 
         Dim circledColor As Color = Functions.clsMathFunctions.riskColor(riskScore)
-        Dim gfx As Graphics = PanelRiskScore.CreateGraphics
-        gfx.Clear(SystemColors.Control)
-        gfx.FillEllipse(New SolidBrush(circledColor), 0, 0, sizeCircle, sizeCircle)
+        Using gfx As Graphics = PanelRiskScore.CreateGraphics
+            gfx.Clear(SystemColors.Control)
+            Using brush As New SolidBrush(circledColor)
+                gfx.FillEllipse(brush, 0, 0, sizeCircle, sizeCircle)
+            End Using
+        End Using
     End Sub
 
     Private Sub PanelRiskScore_Paint(sender As Object, e As PaintEventArgs) Handles PanelRiskScore.Paint
         ' Drawing made with CreateGraphics is lost on repaint, so the marker is redrawn from the
         ' stored values.
-        drawRiskMarker(d_requiredDaysOfSupply, d_minimumDaysSupply)
+        If Not Double.IsNaN(d_minimumDaysSupply) Then
+            drawRiskMarker(d_requiredDaysOfSupply, d_minimumDaysSupply)
+        End If
     End Sub
 
 End Class
