@@ -33,8 +33,8 @@ Namespace Parsers
                 csvParser.ReadFields()
                 While Not csvParser.EndOfData
                     Try
-                        dataFields = csvParser.ReadFields
                         lineCtr = lineCtr + 1
+                        dataFields = csvParser.ReadFields
                         ' Columns 0 to 5 (name, description, node 1, node 2, mode, length) must
                         ' all be present; shorter rows are dropped whole.
                         If dataFields.Count < 6 Then
@@ -169,7 +169,7 @@ Namespace Parsers
                         End If
                         dm.Arcs.Add(arcs)
                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                        errorMsgs = errorMsgs & "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                        errorMsgs = errorMsgs & "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
                     Catch ex As ArgumentException
                         errorMsgs = errorMsgs & ex.Message & vbCrLf & vbCrLf
                     Catch ex As Exception

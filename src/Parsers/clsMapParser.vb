@@ -31,8 +31,8 @@ Public Class clsMapParser
 
             While Not MyReader.EndOfData
                 Try
-                    line = MyReader.ReadFields()
                     x = x + 1
+                    line = MyReader.ReadFields()
 
                     ' All seven columns must be present, even though the description may be left
                     ' empty.
@@ -139,7 +139,7 @@ Public Class clsMapParser
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     ' A malformed line is reported in a dialog rather than added to errorMsgs, and
                     ' reading continues with the next line.
-                    MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
+                    MsgBox("Line " & ex.LineNumber.ToString & " is not valid and will be skipped.")
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception

@@ -48,9 +48,8 @@ Public Class clsNodeParser
                 ' goes on with the next one.
                 Try
                     ' Read in the next record
-                    fields = MyReader.ReadFields()
-
                     currentLine += 1
+                    fields = MyReader.ReadFields()
 
                     ' The checks below index fields 0 to 4 directly (name, description, latitude,
                     ' longitude, domain). Shorter rows are rejected here before any indexing.
@@ -139,7 +138,7 @@ Public Class clsNodeParser
                     dm.Nodes.Add(node)
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception

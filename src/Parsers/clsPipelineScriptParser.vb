@@ -48,9 +48,8 @@ Public Class clsPipelineScriptParser
                 ' Each record has its own Try, so an exception drops only that row.
                 Try
                     ' Read in the next record
-                    fields = MyReader.ReadFields()
-
                     currentLine += 1
+                    fields = MyReader.ReadFields()
 
                     ' Fields 0 to 3 are indexed directly, so four fields are needed.
                     If fields.Count < 4 Then
@@ -156,7 +155,7 @@ Public Class clsPipelineScriptParser
                     End Select
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception

@@ -40,8 +40,8 @@ Public Class clsSupplyTypeParser
 
                 Try
 
-                    currentRow = myReader.ReadFields
                     ln = ln + 1
+                    currentRow = myReader.ReadFields
 
                     '  Instantiate a new supply type and assign values from the file to the
                     '  empty class.
@@ -192,7 +192,7 @@ Public Class clsSupplyTypeParser
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
 
-                    errorMsgs = errorMsgs & "Line " & ex.Message & "is not valid and will be skipped." & vbCrLf & vbCrLf
+                    errorMsgs = errorMsgs & "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbCrLf & vbCrLf
 
                 Catch ex As ArgumentException
 

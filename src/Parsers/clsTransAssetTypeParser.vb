@@ -44,8 +44,8 @@ Public Class clsTransAssetTypeParser
             Do While Not aParser.EndOfData
                 Try
 
-                    curAssets = aParser.ReadFields()
                     rowIndex += 1
+                    curAssets = aParser.ReadFields()
                     ' Rows with fewer than eight fields are skipped entirely.
                     If curAssets.Count < 8 Then
                         errorMsgs &= "Transportation asset type defined on row " & rowIndex.ToString & " does not have the minimum number of required fields defined.  This transportation asset type will not be loaded." & vbNewLine & vbNewLine
@@ -135,7 +135,7 @@ Public Class clsTransAssetTypeParser
                     curTransConfig.TransportationAssetType = curTrans
 
                 Catch ex As MalformedLineException
-                    errorMsgs &= "Line " & ex.Message & "is not valid and will be skipped." & vbNewLine & vbNewLine
+                    errorMsgs &= "Line " & ex.LineNumber.ToString & " is not valid and will be skipped." & vbNewLine & vbNewLine
                 Catch ex As ArgumentException
                     errorMsgs &= ex.Message & vbNewLine & vbNewLine
                 Catch ex As Exception
