@@ -28,6 +28,19 @@ Public Class AdjudicationTests
     End Sub
 
     <Fact>
+    Public Sub RequestsOfOneLevelAreSortedByPriorityEvenWhenTheyDifferByAFraction()
+        Dim dm = openGame()
+        Dim food = dm.SupplyTypes("FOOD")
+        dm.SupplyPrioritizationClasses("MAIN_EFFORT").addOrUpdateSupplyPriority(food, dm.Postures("ATTACK"), 0.3)
+        dm.SupplyPrioritizationClasses("SUPPORTING").addOrUpdateSupplyPriority(food, dm.Postures("DEFEND"), 0.1)
+        Dim requests As New List(Of Adjudicators.clsSupplyRequest) From {
+            New Adjudicators.clsSupplyRequest(dm.Units("BDE_2"), food, 100, 1, 100),
+            New Adjudicators.clsSupplyRequest(dm.Units("BDE_1"), food, 100, 1, 100)}
+        requests.Sort()
+        Assert.Equal("BDE_1", requests(0).Customer.Name)
+    End Sub
+
+    <Fact>
     Public Sub ARequestThatNoRouteCanCarryStaysUnfilled()
         Dim dm = openGame()
         dm.Arcs("FRONT_ROAD").Script.setIsOpen(0, False)

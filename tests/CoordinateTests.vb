@@ -9,6 +9,14 @@ Public Class CoordinateTests
     End Sub
 
     <Fact>
+    Public Sub LongitudesStayWithinTheirRangeAndDifferByTheShorterWay()
+        Assert.Equal(40.0, New clsCoordinate(400, 0).Longitude)
+        Assert.Equal(90.0, New clsCoordinate(0, 1, 0).Longitude, 9)
+        Assert.Equal(20.0, clsCoordinate.longitudeArcDifference(10, -10))
+        Assert.Equal(-41.0, clsCoordinate.longitudeArcDifference(169, -150))
+    End Sub
+
+    <Fact>
     Public Sub ArcSearchMeasuresToTheNearestPartOfTheArc()
         Dim dm = openGame()
         ' FRONT_ROAD runs from (32.0, -97.0) to (32.5, -98.0). Just off its middle it is found;

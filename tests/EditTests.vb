@@ -21,6 +21,17 @@ Public Class EditTests
     End Sub
 
     <Fact>
+    Public Sub AnArcTakesOnlyAModeThatItsNodesAllow()
+        Dim dm = openGame()
+        Dim halfDrawn As New clsArc With {.Node1 = dm.Nodes("DEPOT_NODE")}
+        Assert.Throws(Of ArgumentException)(Sub() halfDrawn.Mode = Enumerations.clsEnumerations.eNetworkMode.SEA)
+        Dim offshore As New clsArc("OFFSHORE", dm.Nodes("PORT_NODE"), dm.Nodes("SEA_POINT"))
+        Assert.Throws(Of ArgumentException)(Sub() offshore.Mode = Enumerations.clsEnumerations.eNetworkMode.HIGHWAY)
+        Dim inland As New clsArc("INLAND", dm.Nodes("PORT_NODE"), dm.Nodes("DEPOT_NODE"))
+        Assert.Throws(Of ArgumentException)(Sub() inland.Mode = Enumerations.clsEnumerations.eNetworkMode.SEA)
+    End Sub
+
+    <Fact>
     Public Sub AUnitsSupplierChangedInItsEditControlAndPropagatedIsSaved()
         Dim dm = openGame()
         Dim edit As New ucUnitEditControl(False)
@@ -157,6 +168,11 @@ Public Class EditTests
         addRow("OIL")
         Assert.Contains("OIL", names())
         Assert.Equal("OIL", member(form.currentEditControl, "lblName").Text)
+
+        ' A new sortie, which has no name column, opens itself.
+        member(list, "comboGameObject").SelectedItem = "Scripted Sortie"
+        addRow("S4")
+        Assert.Same(clsMain.dataManager.ScriptedSorties.Last(), member(form.currentEditControl, "bs_scriptedSorties").Current)
 
         member(list, "comboGameObject").SelectedItem = "Posture"
         addRow("SCREEN")

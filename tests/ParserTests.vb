@@ -54,12 +54,24 @@ Public Class ParserTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyWeatherFileIsReported()
+        Dim dm = openGame()
+        dm.WeatherFilename = writeFile()
+        Dim errors As String = ""
+        Call New Parsers.clsWeatherParser().parseWeatherCSVFile(dm, errors)
+        Assert.Contains("First line of weather file must define weather states.", errors)
+    End Sub
+
+    <Fact>
     Public Sub ArcScriptOpenAndTrafficFieldsLandInTheScript()
         Dim dm = openGame()
-        dm.ArcScriptsFilename = writeFile("Arc Name,Day,Field,Value", "PORT_ROAD,1,IS OPEN,FALSE", "PORT_ROAD,2,TRAFFIC CAPACITY,1234", "PORT_ROAD,3,IS OPEN,maybe")
+        dm.ArcScriptsFilename = writeFile("Arc Name,Day,Field,Value", "PORT_ROAD,1,IS OPEN,FALSE", "PORT_ROAD,2,TRAFFIC CAPACITY,1234", "PORT_ROAD,3,IS OPEN,maybe", """PORT_ROAD""X,4,IS OPEN,TRUE", "PORT_ROAD,5")
         Dim errors As String = ""
         Call New Parsers.clsArcScriptParser().parseArcScriptCSVFile(dm, errors)
         Assert.Contains("maybe: Invalid true/false value for arc PORT_ROAD", errors)
+        ' A line that cannot be split is named by its number and still counted.
+        Assert.Contains("Line 5 is not valid and will be skipped.", errors)
+        Assert.Contains("Arc script defined on row 6 does not have the minimum number of required fields", errors)
         Assert.False(dm.Arcs("PORT_ROAD").Script.getIsOpen(1))
         Assert.Equal(1234.0, dm.Arcs("PORT_ROAD").Script.getTrafficLimit(2))
     End Sub

@@ -34,6 +34,9 @@ Public Class StatusPanelTests
         Dim flow As Series = CType(member(pipelinePanel, "ChartUtilization"), Chart).Series.Single()
         Assert.Equal("HILL_LINE", flow.Name)
         Assert.Equal(dm.GameDuration, flow.Points.Count)
+        ' A pipeline with no history shows no chart, not the one shown before it.
+        pipelinePanel.displayPipeline(New clsPipeline(dm.GameDuration) With {.Name = "DRY_LINE"})
+        Assert.Empty(CType(member(pipelinePanel, "ChartUtilization"), Chart).Series)
     End Sub
 
     <Fact>
