@@ -1,4 +1,0 @@
-Partial Class frmResultViewer
-    Inherits System.Windows.Forms.Form
-
-End Class
