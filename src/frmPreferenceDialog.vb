@@ -4,7 +4,7 @@ Public Class frmPreferenceDialog
 
     Private associatedMapControl As ucMapControl
     Private logNetPens As Dictionary(Of clsSupplyType, Pen)
-    Private shownSupplyType As Object
+    Private shownSupplyType As clsSupplyType
 
     Public Sub New()
 

@@ -20,7 +20,6 @@ Public Class ucPipelineInfo
         d_utilization = 0
         If pipelineData.Count > 0 Then
 
-            ChartUtilization.Series.Clear()
             ' Makes one series per PipelineName; the filter leaves exactly one.
             ChartUtilization.DataBindCrossTable(pipelineData, "PipelineName", "Day", "Utilization", "")
 
