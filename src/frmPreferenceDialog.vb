@@ -65,7 +65,7 @@ Public Class frmPreferenceDialog
     ''' <summary>
     ''' Runs on Shown, not Load, so pens are read fresh each time the dialog appears.
     ''' </summary>
-    Private Sub frmPreferenceDialog_Load(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub frmPreferenceDialog_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.shownSupplyType = Nothing
         LoadFromMapControl(associatedMapControl)
         If ComboBoxSupplyType.SelectedItem IsNot Nothing Then
@@ -111,7 +111,7 @@ Public Class frmPreferenceDialog
         Me.Close()
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles nudBrushSize.ValueChanged
+    Private Sub nudBrushSize_ValueChanged(sender As Object, e As EventArgs) Handles nudBrushSize.ValueChanged
         UcBrushBuilderLand.brushSize = nudBrushSize.Value
         UcBrushBuilderSea.brushSize = nudBrushSize.Value
         UcBrushBuilderShore.brushSize = nudBrushSize.Value

@@ -130,7 +130,7 @@ Public Class ucArcInfo
 
     ''' <summary>
     ''' The ball is drawn straight onto the panel surface, so it is lost on every repaint.
-    ''' PanelRiskScore_Paint redraws it from d_utilization, which is why that value is kept in a
+    ''' PanelRiskBall_Paint redraws it from d_utilization, which is why that value is kept in a
     ''' field.
     ''' </summary>
     Private Sub drawRiskMarker(ByVal riskScore As Double)
@@ -155,7 +155,7 @@ Public Class ucArcInfo
         grfObject.Dispose()
     End Sub
 
-    Private Sub PanelRiskScore_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
+    Private Sub PanelRiskBall_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
         drawRiskMarker(d_utilization)
     End Sub
 

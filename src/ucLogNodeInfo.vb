@@ -143,7 +143,7 @@ Public Class ucLogNodeInfo
 
     End Sub
 
-    Private Sub PanelRiskScore_Paint(sender As Object, e As PaintEventArgs) Handles PanelRiskBall.Paint
+    Private Sub PanelRiskBall_Paint(sender As Object, e As PaintEventArgs) Handles PanelRiskBall.Paint
         ' Drawing from CreateGraphics is lost on the next repaint, so the ball is redrawn here
         ' from the stored risk.
         drawRiskMarker(d_limFacRisk)

@@ -47,7 +47,7 @@ Public Class ucPenBuilder
     End Sub
 
     '' start of program redraw
-    Private Sub ucBrushBuilder_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ucPenBuilder_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If thePen IsNot Nothing Then redrawPanel()
     End Sub
 

@@ -58,7 +58,7 @@ Public Class ucPipelineInfo
         End Using
     End Sub
 
-    Private Sub PanelRiskScore_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
+    Private Sub PanelRiskBall_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PanelRiskBall.Paint
 
         ' Repaints from the stored value set by displayPipeline.
         drawRiskMarker(d_utilization)
