@@ -1,6 +1,5 @@
 Public Class ucBrushBuilder
     Private c_brush As Brush
-    Private c_graphics As Graphics
 
     Private i_brushSize As Integer
 
@@ -54,22 +53,16 @@ Public Class ucBrushBuilder
 
     Private Sub redrawPanel()
         If Not IsNothing(Me.theBrush) Then
-            ' Refresh clears the previous circle before the new one is drawn.
+            ' Refresh clears the previous circle and draws the new one through PanelPreview_Paint.
             Me.PanelPreview.Refresh()
-            Me.c_graphics = PanelPreview.CreateGraphics
-
-            ' Halves round to even: width 47 gives X 24, height 26 gives Y 13, so size 10 fills
-            ' from (19, 8).
-            Dim thispoint As Point = New Point(PanelPreview.Width / 2, PanelPreview.Height / 2)
-            c_graphics.FillEllipse(theBrush, CInt(thispoint.X - Me.brushSize / 2), CInt(thispoint.Y - Me.brushSize / 2), Me.brushSize, Me.brushSize)
-            c_graphics.Dispose()
-
         End If
 
     End Sub
 
     Private Sub PanelPreview_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PanelPreview.Paint
         If Not IsNothing(Me.theBrush) Then
+            ' Halves round to even: width 47 gives X 24, height 26 gives Y 13, so size 10 fills
+            ' from (19, 8).
             Dim thispoint As Point = New Point(PanelPreview.Width / 2, PanelPreview.Height / 2)
             e.Graphics.FillEllipse(theBrush, CInt(thispoint.X - Me.brushSize / 2), CInt(thispoint.Y - Me.brushSize / 2), Me.brushSize, Me.brushSize)
         End If

@@ -25,7 +25,6 @@ Public Class ucPenBuilder
         End Set
     End Property
     Private c_pen As Pen
-    Private c_graphics As Graphics
 
     '' change color
     Private Sub ButtonColor_Click(sender As Object, e As EventArgs) Handles ButtonColor.Click
@@ -39,11 +38,8 @@ Public Class ucPenBuilder
     '' redraw Panel
     Private Sub redrawPanel()
         If thePen Is Nothing Then Return
-        ' Refresh erases the previous line before the new one is drawn.
+        ' Refresh erases the previous line and draws the new one through PanelPreview_Paint.
         PanelPreview.Refresh()
-        c_graphics = PanelPreview.CreateGraphics()
-        c_graphics.DrawLine(thePen, New Point(0, PanelPreview.Height / 2), New Point(PanelPreview.Width, PanelPreview.Height / 2))
-        c_graphics.Dispose()
     End Sub
 
     '' start of program redraw
