@@ -1264,7 +1264,7 @@ Public Class frmMain
         ' If the removed map was selected and others remain, the first one is shown instead.
         If removeSelectedIndex And tsbComboMaps.Items.Count > 0 Then
             Me.tsbComboMaps.SelectedIndex = 0
-        Else
+        ElseIf removeSelectedIndex Then
             Me.uc_MapControl.Map = Nothing
             Me.uc_MapControl.redrawMap()
         End If

@@ -41,6 +41,10 @@ Public Class MapTests
         invoke(form, "ToolStripButton1_Click", form, EventArgs.Empty)
         Assert.Equal(Enumerations.clsEnumerations.eMapMode.SELECTION, map.MapMode)
         Assert.False(CType(member(form, "tsbMeasure"), ToolStripButton).Checked)
+
+        ' Removing a map that is not shown leaves the shown one in place.
+        dm.Maps.Remove("Port")
+        Assert.Same(dm.Maps("Theater"), map.Map)
         closeMainWindow()
     End Sub
 
