@@ -1158,7 +1158,6 @@ Public Class frmMain
     End Function
 
     Public Overrides Function PreProcessMessage(ByRef msg As System.Windows.Forms.Message) As Boolean
-        Call Beep()
         Return MyBase.PreProcessMessage(msg)
 
     End Function
